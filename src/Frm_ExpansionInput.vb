@@ -1,0 +1,6 @@
+''' <summary>
+''' Partial class: size, title and Dispose live in the designer file.
+''' </summary>
+Public Class Frm_ExpansionInput
+
+End Class
