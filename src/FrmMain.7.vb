@@ -138,30 +138,33 @@ Partial Public Class FrmMain
 
 #Region "换中英"
 
-    ''' <summary>
-    ''' Both traditional-Chinese menu items share this handler, and all six language items are set
-    ''' so the two menus show the same choice.
-    ''' </summary>
     Private Sub 繁体中文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 繁体中文ToolStripMenuItem.Click, 繁体中文ToolStripMenuItem1.Click
+        SetUILanguage(Language.繁体中文, "zh-TW")
+    End Sub
+    ''' <summary>
+    ''' The three language handlers of both menus come here with InitValue(1)'s value and the
+    ''' culture of the resources; all six language items are set so the two menus show the same choice.
+    ''' </summary>
+    Public Sub SetUILanguage(ByVal languageIndex As Language, ByVal cultureName As String)
         Try
-            英文ToolStripMenuItem.Checked = False
-            中文ToolStripMenuItem.Checked = False
-            繁体中文ToolStripMenuItem.Checked = True
-            英文EnglishToolStripMenuItem.Checked = False
-            简体中文ToolStripMenuItem.Checked = False
-            繁体中文ToolStripMenuItem1.Checked = True
+            英文ToolStripMenuItem.Checked = (languageIndex = Language.英文)
+            中文ToolStripMenuItem.Checked = (languageIndex = Language.简体中文)
+            繁体中文ToolStripMenuItem.Checked = (languageIndex = Language.繁体中文)
+            英文EnglishToolStripMenuItem.Checked = (languageIndex = Language.英文)
+            简体中文ToolStripMenuItem.Checked = (languageIndex = Language.简体中文)
+            繁体中文ToolStripMenuItem1.Checked = (languageIndex = Language.繁体中文)
             ' This must be set before TreeLanguage and changeLanguage, because the tree builders
             ' and the print routine read InitValue(1).
-            Define.InitValue(1) = 2
+            Define.InitValue(1) = languageIndex
             If LFlag = False Then
                 TreeLanguage()
-                changeLanguage("zh-TW", Me)
+                changeLanguage(cultureName, Me)
             Else
                 ' The current child is closed before the tree is rebuilt. Only the voltage/current
                 ' calibration form is reopened below, and any other child stays closed.
                 Define.fr.Close()
                 TreeLanguage()
-                changeLanguage("zh-TW", Me)
+                changeLanguage(cultureName, Me)
                 ' This branch is empty on purpose in effect: forms other than the two named ones
                 ' are not reopened.
                 If Define.fr.Name <> "Frm_Calibrate_VoltCurrent" And Define.fr.Name <> "Frm_About" Then

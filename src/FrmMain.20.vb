@@ -1,0 +1,172 @@
+Imports System.IO.Ports
+
+Partial Public Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Reads the saved settings, starts the worker (Works sizes the arrays and starts TmrMain),
+    ''' fills the port list and applies the saved language, which also builds the saved model's
+    ''' tree.
+    ''' </summary>
+    Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ReadInitValue()
+        Works()
+        FillPortList()
+        Select Case Val(InitValue(1))
+            Case Language.英文
+                SetUILanguage(Language.英文, "en")
+            Case Language.繁体中文
+                SetUILanguage(Language.繁体中文, "zh-TW")
+            Case Else
+                SetUILanguage(Language.简体中文, "zh-CN")
+        End Select
+        If TreeView1.Nodes.Count > 0 Then
+            TreeView1.Nodes(0).Expand()
+            TreeView1.SelectedNode = TreeView1.Nodes(0)
+        End If
+    End Sub
+
+    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        TmrMain.Enabled = False
+        SaveConfig()
+    End Sub
+
+    ''' <summary>
+    ''' HGM7200_Main waits for replies with Application.DoEvents, so the timer is stopped while a
+    ''' step runs; otherwise a tick would start the next step inside the current one.
+    ''' </summary>
+    Private Sub TmrMain_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TmrMain.Tick
+        TmrMain.Enabled = False
+        Try
+            HGM7200_Main()
+        Finally
+            TmrMain.Enabled = True
+        End Try
+    End Sub
+
+    Private Sub 简体中文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 简体中文ToolStripMenuItem.Click, 中文ToolStripMenuItem.Click
+        SetUILanguage(Language.简体中文, "zh-CN")
+    End Sub
+
+    Private Sub 英文EnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 英文EnglishToolStripMenuItem.Click, 英文ToolStripMenuItem.Click
+        SetUILanguage(Language.英文, "en")
+    End Sub
+
+    ''' <summary>
+    ''' WorkMain's step 6 reads the configuration once RConfig is set, and step 7 writes it once
+    ''' WConfig is set. The toolbar's read and write buttons stand beside the File buttons as the
+    ''' Connect menu's two items stand beside the port.
+    ''' </summary>
+    Private Sub 读取配置RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读取配置RToolStripMenuItem.Click, ToolStripButton9.Click
+        ComCmd.RConfig = True
+    End Sub
+
+    Private Sub 写入配置WToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 写入配置WToolStripMenuItem.Click, ToolStripButton8.Click
+        ComCmd.WConfig = True
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' InitValue(2) holds a serial port name, "USB" or "TCP/IP". A saved name that the machine
+    ''' does not list (a pseudo-terminal, say) is kept in the list.
+    ''' </summary>
+    Private Sub FillPortList()
+        ToolStripSplitButton1.Items.Clear()
+        ToolStripSplitButton1.Items.AddRange(SerialPort.GetPortNames())
+        ToolStripSplitButton1.Items.Add("USB")
+        ToolStripSplitButton1.Items.Add("TCP/IP")
+        If InitValue(2) <> "" And Not ToolStripSplitButton1.Items.Contains(InitValue(2)) Then
+            ToolStripSplitButton1.Items.Add(InitValue(2))
+        End If
+        ToolStripSplitButton1.SelectedItem = InitValue(2)
+    End Sub
+
+    Private Sub 端口UToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 端口UToolStripMenuItem.Click
+        FillPortList()
+        ToolStripSplitButton1.Select()
+        ToolStripSplitButton1.DroppedDown = True
+    End Sub
+
+    ''' <summary>
+    ''' A new port takes effect at WorkMain's step 1, which opens the link that OpenCom picks from
+    ''' InitValue(2).
+    ''' </summary>
+    Private Sub ToolStripSplitButton1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.SelectedIndexChanged
+        If ToolStripSplitButton1.Text = "" Or ToolStripSplitButton1.Text = InitValue(2) Then Return
+        InitValue(2) = ToolStripSplitButton1.Text
+        Com_Err = False
+        WorkNum = 0
+    End Sub
+
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
+        Dim openFileDlg As New OpenFileDialog()
+        openFileDlg.Filter = "config.hgm|*.hgm"
+        If openFileDlg.ShowDialog <> Windows.Forms.DialogResult.OK Then Return
+        If OpenFile(openFileDlg.FileName) = False Then
+            MsgBox(Common.Info(info_Text.错误))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads a file that SaveFile wrote: the model line, then one line per setting code in the
+    ''' same order, then the PLC section. A label line stands for its code: below &amp;H2C9 for the
+    ''' ten codes of its range, above for its own code only, as SaveFile writes them; its text goes
+    ''' back into IndataConfig through string_Conversion_A. Returns False when the file is not
+    ''' such a file or a line cannot be read.
+    ''' </summary>
+    Public Function OpenFile(ByVal FileName As String) As Boolean
+        Try
+            Dim lines() As String = IO.File.ReadAllLines(FileName)
+            If lines.Length < 2 Or Not lines(0).StartsWith("File version=") Then Return False
+            fr.Close()
+            InitValue(0) = Mid(lines(1), InStr(lines(1), "=") + 1)
+            SetCurrentControl()
+            Dim codenum As Integer = 0
+            Dim n As Integer = 2
+            While n < lines.Length And codenum <= &HD76
+                Dim value As String = Mid(lines(n), InStr(lines(n), "=") + 1)
+                If IsNumeric(value) Then
+                    IndataConfig(codenum) = CUShort(value)
+                    codenum += 1
+                Else
+                    string_Conversion_A(value, codenum)
+                    codenum += IIf(codenum < &H2C9, 10, 1)
+                End If
+                n += 1
+            End While
+            For n = n To lines.Length - 1
+                Dim key As String = Microsoft.VisualBasic.Left(lines(n), InStr(lines(n), "=") - 1)
+                Dim value As String = Mid(lines(n), InStr(lines(n), "=") + 1)
+                Dim index As Integer = Val(System.Text.RegularExpressions.Regex.Match(key, "\d+$").Value) - 1
+                If key.StartsWith("Timer") Then
+                    PLC_Timer_Data(index) = value
+                ElseIf key.StartsWith("Counter") Then
+                    PLC_Counter_Data(index) = value
+                ElseIf key.StartsWith("Function") Then
+                    PLC_Function_Data(index) = value
+                ElseIf key = "PLC数量" Then
+                    PLC_Count = value
+                End If
+            Next
+            ReDim InData(IndataConfig.Length - 1)
+            IndataConfig.CopyTo(InData, 0)
+            Config_string_Conversion_B()
+            Text = InitValue(0) & "  V" & Application.ProductVersion
+            ToolStripLabel4.Text = IIf(InitValue(1) = 1, "Config File:", "配置文件：")
+            ToolStripLabel4.Visible = True
+            ToolStripTextBox4.Text = FileName
+            ToolStripTextBox4.Visible = True
+            ComCheck()
+            TreeLanguage()
+            TreeView1.Nodes(0).Expand()
+            TreeView1.SelectedNode = TreeView1.Nodes(0).Nodes(0)
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+End Class
