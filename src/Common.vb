@@ -1677,10 +1677,10 @@ Err1:
     Public Sub changeLanguage(ByVal languageName As String, ByVal frm As Form)
         Dim subform As Form
         Try
-            SetLanguage(languageName, frm)
+            LanguageHelper.SetLanguage(languageName, frm)
             ' Each MDI child gets the language as well as the main form.
             For Each subform In frm.MdiChildren
-                SetLanguage(languageName, subform)
+                LanguageHelper.SetLanguage(languageName, subform)
             Next subform
         Catch er As Exception
             Throw er

@@ -17,13 +17,13 @@ Public Class Frm_Translate
         End If
 
         ' The model picks the folder the open and save-as dialogs start in.
-        If InitValue.Item(0) = "HGM8110ZDC" Then '8100转接板文件夹
+        If InitValue(0) = "HGM8110ZDC" Then '8100转接板文件夹
             FileDir = "\HGM8110ZDClanguage"
-        ElseIf InitValue.Item(0) = "HGM8151" Or InitValue.Item(0) = "HGM8152" Then
+        ElseIf InitValue(0) = "HGM8151" Or InitValue(0) = "HGM8152" Then
             FileDir = "\HGM815Xlanguage"
-        ElseIf InitValue.Item(0) = "HGM8151Z" Or InitValue.Item(0) = "HGM8152Z" Then
+        ElseIf InitValue(0) = "HGM8151Z" Or InitValue(0) = "HGM8152Z" Then
             FileDir = "\HGM815XZDClanguage"
-        ElseIf InitValue.Item(0) = "HGM8110Z" Or InitValue.Item(0) = "HGM8120Z" Then
+        ElseIf InitValue(0) = "HGM8110Z" Or InitValue(0) = "HGM8120Z" Then
             FileDir = "\HGM8100Zlanguage"
         Else
             FileDir = "\HighMultiLang"
@@ -143,7 +143,7 @@ Public Class Frm_Translate
         End If
 
         ' Only USB sets WriteLangString; the glyph pass and save below run for either port.
-        If InitValue.Item(2) = "USB" Then
+        If InitValue(2) = "USB" Then
             ComCmd.WriteLangString = True
             ReturnFlag = True
             Button2.Enabled = False
@@ -215,37 +215,37 @@ Public Class Frm_Translate
                 ' The standard file follows the interface language and the model. It fills column
                 ' 1 before the chosen translation fills column 2.
                 If InitValue(1) = 0 Then '中文
-                    If InitValue.Item(0) = "HGM8110ZDC" Then '8100转接板文件夹
+                    If InitValue(0) = "HGM8110ZDC" Then '8100转接板文件夹
                         FillDataGridView(Application.StartupPath + "\" + "HGM8110ZDClanguageStandard" + "\" + "Chinese_8110ZDC" + ".lang", 1)
-                    ElseIf InitValue.Item(0) = "HGM8151" Or InitValue.Item(0) = "HGM8152" Then
+                    ElseIf InitValue(0) = "HGM8151" Or InitValue(0) = "HGM8152" Then
                         FillDataGridView(Application.StartupPath + "\" + "HGM815XlanguageStandard" + "\" + "Chinese" + ".lang", 1)
-                    ElseIf InitValue.Item(0) = "HGM8151Z" Or InitValue.Item(0) = "HGM8152Z" Then
+                    ElseIf InitValue(0) = "HGM8151Z" Or InitValue(0) = "HGM8152Z" Then
                         FillDataGridView(Application.StartupPath + "\" + "HGM815XZDClanguageStandard" + "\" + "Chinese" + ".lang", 1)
-                    ElseIf InitValue.Item(0) = "HGM8110Z" Or InitValue.Item(0) = "HGM8120Z" Then
+                    ElseIf InitValue(0) = "HGM8110Z" Or InitValue(0) = "HGM8120Z" Then
                         FillDataGridView(Application.StartupPath + "\" + "HGM8100ZlanguageStandard" + "\" + "ChineseH" + ".lang", 1)
                     Else
                         FillDataGridView(Application.StartupPath + "\" + "ChineseH" + ".lang", 1)
                     End If
                 ElseIf InitValue(1) = 2 Then 'TW
-                    If InitValue.Item(0) = "HGM8110ZDC" Then '8100转接板文件夹
+                    If InitValue(0) = "HGM8110ZDC" Then '8100转接板文件夹
                         FillDataGridView(Application.StartupPath + "\" + "HGM8110ZDClanguageStandard" + "\" + "TraditionalChinese_8110ZDC" + ".lang", 1)
-                    ElseIf InitValue.Item(0) = "HGM8151" Or InitValue.Item(0) = "HGM8152" Then
+                    ElseIf InitValue(0) = "HGM8151" Or InitValue(0) = "HGM8152" Then
                         FillDataGridView(Application.StartupPath + "\" + "HGM815XlanguageStandard" + "\" + "TraditionalChinese" + ".lang", 1)
-                    ElseIf InitValue.Item(0) = "HGM8151Z" Or InitValue.Item(0) = "HGM8152Z" Then
+                    ElseIf InitValue(0) = "HGM8151Z" Or InitValue(0) = "HGM8152Z" Then
                         FillDataGridView(Application.StartupPath + "\" + "HGM815XZDClanguageStandard" + "\" + "TraditionalChinese" + ".lang", 1)
-                    ElseIf InitValue.Item(0) = "HGM8110Z" Or InitValue.Item(0) = "HGM8120Z" Then
+                    ElseIf InitValue(0) = "HGM8110Z" Or InitValue(0) = "HGM8120Z" Then
                         FillDataGridView(Application.StartupPath + "\" + "HGM8100ZlanguageStandard" + "\" + "TraditionalChineseH" + ".lang", 1)
                     Else
                         FillDataGridView(Application.StartupPath + "\" + "TraditionalChineseH" + ".lang", 1)
                     End If
                 Else '英语
-                    If InitValue.Item(0) = "HGM8110ZDC" Then '8100转接板文件夹
+                    If InitValue(0) = "HGM8110ZDC" Then '8100转接板文件夹
                         FillDataGridView(Application.StartupPath + "\" + "HGM8110ZDClanguageStandard" + "\" + "English_8110ZDC" + ".lang", 1)
-                    ElseIf InitValue.Item(0) = "HGM8151" Or InitValue.Item(0) = "HGM8152" Then
+                    ElseIf InitValue(0) = "HGM8151" Or InitValue(0) = "HGM8152" Then
                         FillDataGridView(Application.StartupPath + "\" + "HGM815XlanguageStandard" + "\" + "English" + ".lang", 1)
-                    ElseIf InitValue.Item(0) = "HGM8151Z" Or InitValue.Item(0) = "HGM8152Z" Then
+                    ElseIf InitValue(0) = "HGM8151Z" Or InitValue(0) = "HGM8152Z" Then
                         FillDataGridView(Application.StartupPath + "\" + "HGM815XZDClanguageStandard" + "\" + "English" + ".lang", 1)
-                    ElseIf InitValue.Item(0) = "HGM8110Z" Or InitValue.Item(0) = "HGM8120Z" Then
+                    ElseIf InitValue(0) = "HGM8110Z" Or InitValue(0) = "HGM8120Z" Then
                         FillDataGridView(Application.StartupPath + "\" + "HGM8100ZlanguageStandard" + "\" + "EnglishH" + ".lang", 1)
                     Else
                         FillDataGridView(Application.StartupPath + "\" + "EnglishH" + ".lang", 1)
