@@ -14,9 +14,9 @@ Public Class Frm_UpDate
         网络连接超时
     End Enum
 
-    Private httpURL_XML As String = "http://www.vendor.example/soft/shuomingshu/HGM8100.xml" '测试软件升级配置文件地址
-    Private httpURL_Exe As String = "http://www.vendor.example/soft/shuomingshu/HGM8100"  '测试软件地址+ NetVersion + ".rar"
-    Private httpIP_Ping As String = "203.0.113.10"
+    Private httpURL_XML As String = My.Settings.UpdateXmlUrl '测试软件升级配置文件地址
+    Private httpURL_Exe As String = My.Settings.UpdateExeUrl  '测试软件地址+ NetVersion + ".rar"
+    Private httpIP_Ping As String = My.Settings.UpdatePingAddress
     '******************************************************************************************
     Dim xmlDoc As New XmlDocument
     Dim xmlNode As XmlNode
@@ -25,7 +25,7 @@ Public Class Frm_UpDate
     Private ExitErr As Boolean = False
     Public ChkType_Result() As String = {"有最新版本是否更新?", "您的测试软件已经是最新版本!", "您的版本号有误，请通知厂商！", "版本号有误，请通知厂商！"}
     Private Sub Linguister()
-        If InitValue(1) = Language.Chinese Then
+        If InitValue(1) = Language.简体中文 Then
             Button1.Text = "升级"
             If Click_OnLineUpdate Then
                 Button2.Text = "取消"
@@ -34,7 +34,7 @@ Public Class Frm_UpDate
             End If
             CheckBox1.Text = "以后不再提醒"
             Me.Text = "检测更新"
-        ElseIf InitValue(1) = Language.Taiwan Then
+        ElseIf InitValue(1) = Language.繁体中文 Then
             Button1.Text = "升級"
             If Click_OnLineUpdate Then
                 Button2.Text = "取消"
@@ -128,9 +128,9 @@ Public Class Frm_UpDate
             ivar = ChkVersionType(Ver1, NetVersion)
             Select Case ivar
                 Case 0 '有更新
-                    If InitValue(1) = Language.Chinese Then
+                    If InitValue(1) = Language.简体中文 Then
                         Label1.Text = "当前版本:V" & Ver1 & Chr_New(13) & Chr_New(10) & "最新版本:" & NetVersion
-                    ElseIf InitValue(1) = Language.Taiwan Then
+                    ElseIf InitValue(1) = Language.繁体中文 Then
                         Label1.Text = "當前版本:V" & Ver1 & Chr_New(13) & Chr_New(10) & "最新版本:" & NetVersion
                     Else
                         Label1.Text = "Current Version:V" & Ver1 & Chr_New(13) & Chr_New(10) & "Latest  Version:" & NetVersion
@@ -171,9 +171,9 @@ Public Class Frm_UpDate
             Select Case ivar
                 Case 0 '有更新
                     Button1.Enabled = True
-                    If InitValue(1) = Language.Chinese Then
+                    If InitValue(1) = Language.简体中文 Then
                         Label1.Text = "当前版本:V" & Ver1 & Chr_New(13) & Chr_New(10) & "最新版本:" & NetVersion
-                    ElseIf InitValue(1) = Language.Taiwan Then
+                    ElseIf InitValue(1) = Language.繁体中文 Then
                         Label1.Text = "當前版本:V" & Ver1 & Chr_New(13) & Chr_New(10) & "最新版本:" & NetVersion
                     Else
                         Label1.Text = "Current Version:V" & Ver1 & Chr_New(13) & Chr_New(10) & "Latest  Version:" & NetVersion
@@ -181,9 +181,9 @@ Public Class Frm_UpDate
                 Case 1 '无更新
                     TreeView1.Nodes.Clear()
                     Button1.Enabled = False
-                    If InitValue(1) = Language.Chinese Then
+                    If InitValue(1) = Language.简体中文 Then
                         Label1.Text = "当前版本:V" & Ver1 & Chr_New(13) & Chr_New(10) & "您的测试软件已经是最新版本!"
-                    ElseIf InitValue(1) = Language.Taiwan Then
+                    ElseIf InitValue(1) = Language.繁体中文 Then
                         Label1.Text = "當前版本:V" & Ver1 & Chr_New(13) & Chr_New(10) & "您的測試軟件已經是最新版本!"
                     Else
                         Label1.Text = "Current Version:V" & Ver1 & Chr_New(13) & Chr_New(10) & "Your test software is the latest version!"
@@ -191,9 +191,9 @@ Public Class Frm_UpDate
                 Case 2
                     TreeView1.Nodes.Clear()
                     Button1.Enabled = False
-                    If InitValue(1) = Language.Chinese Then
+                    If InitValue(1) = Language.简体中文 Then
                         Label1.Text = "您的版本号有误，请通知厂商！"
-                    ElseIf InitValue(1) = Language.Taiwan Then
+                    ElseIf InitValue(1) = Language.繁体中文 Then
                         Label1.Text = "您的版本號有誤，請通知廠商！"
                     Else
                         Label1.Text = "The version is wrong,inform the manufacturer  please!"
@@ -201,9 +201,9 @@ Public Class Frm_UpDate
                 Case 3 '故障提示
                     TreeView1.Nodes.Clear()
                     Button1.Enabled = False
-                    If InitValue(1) = Language.Chinese Then
+                    If InitValue(1) = Language.简体中文 Then
                         Label1.Text = "版本号有误，请通知厂商！"
-                    ElseIf InitValue(1) = Language.Taiwan Then
+                    ElseIf InitValue(1) = Language.繁体中文 Then
                         Label1.Text = "版本號有誤，請通知廠商！"
                     Else
                         Label1.Text = "The version is wrong,inform the manufacturer  please!"
@@ -244,9 +244,9 @@ Public Class Frm_UpDate
                     ' LoadTreeview throws. A missing VersionNumber makes GetPara throw. Both end
                     ' up as a file format error.
                     Try
-                        If InitValue(1) = Language.Chinese Then
+                        If InitValue(1) = Language.简体中文 Then
                             LoadTreeview("Chinese")
-                        ElseIf InitValue(1) = Language.Taiwan Then
+                        ElseIf InitValue(1) = Language.繁体中文 Then
                             LoadTreeview("Traditional")
                         Else
                             LoadTreeview("English")
