@@ -1,7 +1,7 @@
 Partial Public Class Frm_Calibrate_VoltCurrent_DC
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         ' A nonzero WriteJZData means a write is still pending. Returning first leaves JZDataBuf
         ' untouched while it is queued.
         If ComCmd.WriteJZData > 0 Then Return
@@ -33,7 +33,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
 
     End Sub
 
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         If ComCmd.WriteJZData > 0 Then Return
         ReDim JZDataBuf(1)
 
@@ -57,7 +57,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
 
     End Sub
 
-    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
         If ComCmd.WriteJZData > 0 Then Return
         ReDim JZDataBuf(1)
         ' 1000 restores both DC factors to their default. It sits at the centre of the 700..1300
@@ -67,7 +67,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 17 + CompanyJZAddr
     End Sub
 
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         Try
             If ComCmd.WriteJZData > 0 Then Return
             ReDim JZDataBuf(0)
@@ -91,7 +91,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         End Try
     End Sub
 
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         Try
             If ComCmd.WriteJZData > 0 Then Return
 
@@ -110,7 +110,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         End Try
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Try
             If ComCmd.WriteJZData > 0 Then Return
             ReDim JZDataBuf(0)
@@ -130,7 +130,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
     End Sub
 
 
-    Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
         Try
             If ComCmd.WriteJZData > 0 Then Return
 
@@ -170,7 +170,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         End Try
     End Sub
 
-    Private Sub Button45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button45.Click
         Try
             If ComCmd.WriteJZData > 0 Then Return
 
@@ -209,7 +209,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         End Try
     End Sub
 
-    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
         Try
             If ComCmd.WriteJZData > 0 Then Return
 
@@ -299,7 +299,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         End Try
     End Sub
 
-    Private Sub Button33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button33.Click
         If ComCmd.WriteJZData > 0 Then Return
         ReDim JZDataBuf(27)
 
@@ -322,7 +322,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 35 + CompanyJZAddr
     End Sub
 
-    Private Sub Button46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button46.Click
         If ComCmd.WriteJZData > 0 Then Return
         ReDim JZDataBuf(0)
 
@@ -344,7 +344,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
     End Sub
 
 
-    Private Sub Button47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button47.Click
         If ComCmd.WriteJZData > 0 Then Return
         ReDim JZDataBuf(0)
 
@@ -362,7 +362,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 5 + CompanyJZAddr
     End Sub
 
-    Private Sub Button48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button48.Click
         If ComCmd.WriteJZData > 0 Then Return
         ReDim JZDataBuf(0)
 
@@ -380,11 +380,11 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 6 + CompanyJZAddr
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         ControlTypeFlag = True
     End Sub
 
-    Private Sub Button49_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button49_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button49.Click
         If ComCmd.WriteJZData > 0 Then Return
 
         ' DefaultButton2 makes Cancel the default, so pressing Enter does not start this.

@@ -1,7 +1,7 @@
 Partial Public Class Frm_Calibrate_VoltCurrent_DC
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Runs on every tick. The reference voltages entered are rescaled only when ModConfig(88)
         ' changes. A value of 0 divides them by 1.732 and 1 multiplies them. Any other value is
         ' only recorded. Example: 400 entered, switching to 0 gives about 230.9.
@@ -275,7 +275,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
 
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ' A nonzero WriteJZData means a write is still pending. Filling JZDataBuf now would
         ' overwrite it before it is sent, so the click is ignored.
         If ComCmd.WriteJZData > 0 Then
@@ -310,7 +310,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -331,7 +331,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 11 + CompanyJZAddr
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -352,7 +352,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 12 + CompanyJZAddr
     End Sub
 
-    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -385,7 +385,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 4 + CompanyJZAddr
     End Sub
 
-    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -417,7 +417,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 4 + CompanyJZAddr
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -441,7 +441,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 13 + CompanyJZAddr
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -461,7 +461,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 14 + CompanyJZAddr
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -481,7 +481,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 15 + CompanyJZAddr
     End Sub
 
-    Private Sub Button43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button43.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -504,7 +504,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 16 + CompanyJZAddr
     End Sub
 
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -528,7 +528,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 13 + CompanyJZAddr
     End Sub
 
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If
@@ -548,7 +548,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
         ComCmd.WriteJZData = 13 + CompanyJZAddr
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         If ComCmd.WriteJZData > 0 Then
             Exit Sub
         End If

@@ -40,7 +40,7 @@ Partial Public Class Frm_Gens
     ''' This runs on both enabling and disabling. ReadWriteFlag decides whether the controls are
     ''' reloaded from stored values or written out.
     ''' </summary>
-    Private Sub Frm_Gens_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Gens_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag = True Then
             ReadValue()
         Else
@@ -51,11 +51,11 @@ Partial Public Class Frm_Gens
     ''' <summary>
     ''' Closing always saves, whatever ReadWriteFlag is set to.
     ''' </summary>
-    Private Sub Frm_Gens_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Gens_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
     End Sub
 
-    Private Sub Frm_Gens_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Gens_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If InitValue(0) = "HGM9580" Then
             Panel8.Visible = False
             Label39.Visible = False

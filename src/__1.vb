@@ -78,7 +78,7 @@ Partial Public Class Frm_实时_8110ZDC
     Dim MainsACSystem As UInt16
     Dim GensACSystem As UInt16
 
-    Private Sub Frm_实时1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_实时1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' The read-configuration state is entered before the display timer starts.
         ComCmd.RModeConfig = True '进入读取数据配置状态
@@ -282,5 +282,73 @@ Partial Public Class Frm_实时_8110ZDC
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Captions of the output buttons in the language InitValue(1) selects (0, 2 or 1). Each output
+    ''' owns a pair: the odd button switches the remote control output on, the even one off.
+    ''' </summary>
+    Private Sub Linguister()
+        Dim OnText As String, OffText As String
+        If InitValue(1) = 0 Then
+            OnText = "开"
+            OffText = "关"
+        ElseIf InitValue(1) = 2 Then
+            OnText = "開"
+            OffText = "關"
+        Else
+            OnText = "On"
+            OffText = "Off"
+        End If
+        Button1.Text = OnText
+        Button2.Text = OffText
+        Button3.Text = OnText
+        Button4.Text = OffText
+        Button5.Text = OnText
+        Button6.Text = OffText
+        Button7.Text = OnText
+        Button8.Text = OffText
+        Button9.Text = OnText
+        Button10.Text = OffText
+        Button11.Text = OnText
+        Button12.Text = OffText
+    End Sub
+
+    ' Output n (function code 26) is remote control output n: both its buttons send code 20 + n,
+    ' the even one clears RemoteContorlFlag first so the coil is written off.
+    Private Sub Multicontrols_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click
+        Dim bt As Button = CType(sender, Button)
+        Select Case bt.Name
+            Case "Button1"
+                ComCmd.RemoteControl = 21       '开始写指令
+            Case "Button2"
+                RemoteContorlFlag = 0
+                ComCmd.RemoteControl = 21       '开始写指令
+            Case "Button3"
+                ComCmd.RemoteControl = 22       '开始写指令
+            Case "Button4"
+                RemoteContorlFlag = 0
+                ComCmd.RemoteControl = 22       '开始写指令
+            Case "Button5"
+                ComCmd.RemoteControl = 23       '开始写指令
+            Case "Button6"
+                RemoteContorlFlag = 0
+                ComCmd.RemoteControl = 23       '开始写指令
+            Case "Button7"
+                ComCmd.RemoteControl = 24       '开始写指令
+            Case "Button8"
+                RemoteContorlFlag = 0
+                ComCmd.RemoteControl = 24       '开始写指令
+            Case "Button9"
+                ComCmd.RemoteControl = 25       '开始写指令
+            Case "Button10"
+                RemoteContorlFlag = 0
+                ComCmd.RemoteControl = 25       '开始写指令
+            Case "Button11"
+                ComCmd.RemoteControl = 26       '开始写指令
+            Case "Button12"
+                RemoteContorlFlag = 0
+                ComCmd.RemoteControl = 26       '开始写指令
+        End Select
     End Sub
 End Class
