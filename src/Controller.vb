@@ -211,7 +211,7 @@ Public Class Controller
     End Property
     Public Overridable ReadOnly Property Temperature_TW() As String()
         Get
-            Return _Pressure_TW
+            Return _Temperature_TW
         End Get
     End Property
 #End Region

@@ -11,7 +11,7 @@ Partial Public Class FrmMain
     Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ReadInitValue()
         Works()
-        FillPortList()
+        ComCheck()
         Select Case Val(InitValue(1))
             Case Language.英文
                 SetUILanguage(Language.英文, "en")
@@ -70,35 +70,16 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' InitValue(2) holds a serial port name, "USB" or "TCP/IP". A saved name that the machine
-    ''' does not list (a pseudo-terminal, say) is kept in the list.
-    ''' </summary>
-    Private Sub FillPortList()
-        ToolStripSplitButton1.Items.Clear()
-        ToolStripSplitButton1.Items.AddRange(SerialPort.GetPortNames())
-        ToolStripSplitButton1.Items.Add("USB")
-        ToolStripSplitButton1.Items.Add("TCP/IP")
-        If InitValue(2) <> "" And Not ToolStripSplitButton1.Items.Contains(InitValue(2)) Then
-            ToolStripSplitButton1.Items.Add(InitValue(2))
-        End If
-        ToolStripSplitButton1.SelectedItem = InitValue(2)
-    End Sub
-
-    Private Sub 端口UToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 端口UToolStripMenuItem.Click
-        FillPortList()
-        ToolStripSplitButton1.Select()
-        ToolStripSplitButton1.DroppedDown = True
-    End Sub
-
-    ''' <summary>
-    ''' A new port takes effect at WorkMain's step 1, which opens the link that OpenCom picks from
-    ''' InitValue(2).
+    ''' The toolbar's port list and the Port menu (both filled by ComCheck) choose InitValue(2): a
+    ''' serial port name, "USB" or "TCP/IP". A new port takes effect at WorkMain's step 1, which
+    ''' opens the link that OpenCom picks from InitValue(2).
     ''' </summary>
     Private Sub ToolStripSplitButton1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.SelectedIndexChanged
         If ToolStripSplitButton1.Text = "" Or ToolStripSplitButton1.Text = InitValue(2) Then Return
         InitValue(2) = ToolStripSplitButton1.Text
         Com_Err = False
         WorkNum = 0
+        ComCheck()
     End Sub
 
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
@@ -149,6 +130,10 @@ Partial Public Class FrmMain
                     PLC_Function_Data(index) = value
                 ElseIf key = "PLC数量" Then
                     PLC_Count = value
+                    ReDim PLC_Logic_Data(Math.Max(PLC_Count, 1) - 1, 1)
+                ElseIf key.StartsWith("PLCData") Then
+                    ' TwoToOneArray wrote the rows one after another, two bytes a row.
+                    PLC_Logic_Data(index \ 2, index Mod 2) = value
                 End If
             Next
             ReDim InData(IndataConfig.Length - 1)

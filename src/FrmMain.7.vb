@@ -145,7 +145,7 @@ Partial Public Class FrmMain
     ''' The three language handlers of both menus come here with InitValue(1)'s value and the
     ''' culture of the resources; all six language items are set so the two menus show the same choice.
     ''' </summary>
-    Public Sub SetUILanguage(ByVal languageIndex As Language, ByVal cultureName As String)
+    Friend Sub SetUILanguage(ByVal languageIndex As Language, ByVal cultureName As String)
         Try
             英文ToolStripMenuItem.Checked = (languageIndex = Language.英文)
             中文ToolStripMenuItem.Checked = (languageIndex = Language.简体中文)

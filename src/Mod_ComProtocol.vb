@@ -650,6 +650,8 @@ Module Mod_ComProtocol
         Dim Ports As New List(Of String)(IO.Ports.SerialPort.GetPortNames())
         Ports.Add("USB")
         Ports.Add("TCP/IP")
+        ' A saved port that the machine does not list (a pseudo-terminal, say) stays choosable.
+        If InitValue(2) <> "" AndAlso Not Ports.Contains(InitValue(2)) Then Ports.Add(InitValue(2))
         FrmMain.端口UToolStripMenuItem.DropDownItems.Clear()
         FrmMain.ToolStripSplitButton1.Items.Clear()
         For Each Port As String In Ports
@@ -663,8 +665,7 @@ Module Mod_ComProtocol
     End Sub
 
     Private Sub PortItem_Click(ByVal sender As Object, ByVal e As EventArgs)
-        InitValue(2) = CType(sender, ToolStripMenuItem).Text
-        ComCheck()
+        FrmMain.ToolStripSplitButton1.SelectedItem = CType(sender, ToolStripMenuItem).Text
     End Sub
 #End Region
 
