@@ -37,11 +37,9 @@ Module Program
     Private Flash As New Dictionary(Of UInteger, Byte)
     Private ReadOnly Gate As New Object
 
-    ' Register addresses. JianKongAddr and ZKUcode_Addr are not declared in the program's first
-    ' commit; these defaults are assumptions, and options change them:
-    ' JianKongAddr: WorkMain reads 294 words from it into RealTimeData and the blocks after them
-    ' start at 427 (= 133 + 294), and the older 200-word block ended at 333 (= 133 + 200).
-    Private JianKongAddr As Integer = 133
+    ' Register addresses: the defaults are the program's Mod_ComProtocol.JianKongAddr and
+    ' ZKUcode_Addr, and options change them.
+    Private JianKongAddr As Integer = 39
     ' RealTimeData(170) is the model code (JianKongVerAddr) and RealTimeData(171) its version
     ' (JianKongVerVerAddr): RealTimeData(k) mirrors register JianKongAddr + k.
     Private Const JianKongVerAddr As Integer = 170
@@ -50,7 +48,7 @@ Module Program
     ' them. Functions 10 and 11 reach the same words by byte address: byte ZKUcode_Addr + 2n is
     ' the high byte of register ZKUcode_Addr + n (WriteUcode writes the counts at + 2 and the
     ' codes at + 8, which ReadUnicode reads back as registers + 1 and + 4).
-    Private ZKUcodeAddr As Integer = 15000
+    Private ZKUcodeAddr As Integer = 21000
     Private Const ZKUcodeWords As Integer = 4 + 2048
     ' Event log (HGM7200MainF.ReadEventlog_More, WorkMain step 9): register 10000 holds the
     ' record count, 10001 the slot reading starts at once the log has wrapped, records of 30
@@ -76,7 +74,7 @@ Module Program
         "  --model    model name as the program names it (HGM8110V/L/CAN, HGM8151Z, ...) or its code;" & vbLf &
         "             default HGM8110V/L/CAN (8110); held at register JianKongAddr + 170" & vbLf &
         "  --version  version number held at register JianKongAddr + 171, default 52" & vbLf &
-        "  --jiankong JianKongAddr, default 133;  --zkucode ZKUcode_Addr, default 15000" & vbLf &
+        "  --jiankong JianKongAddr, default 39;  --zkucode ZKUcode_Addr, default 21000" & vbLf &
         "  --zkmax    maximum of the glyph code table (register ZKUcode_Addr + 3), default 300" & vbLf &
         "  --event    seed one event-log record of type TYPE (0 start/stop, 1 shutdown, 2 trip..." & vbLf &
         "             as ReadEventlog_More reads it) and code CODE; repeat for more records"
