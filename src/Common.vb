@@ -1508,7 +1508,7 @@ Err1:
                         End If
                     End If
                 Else '已经找到
-                    If InStr(a, "//" & LTrim(Str(Wi))) > 0 Then
+                    If InStr(a, "//" & LTrim(Microsoft.VisualBasic.Str(Wi))) > 0 Then
                         TypeNo = 0
                         blnDataString = True
                         Wi += 1

@@ -315,8 +315,8 @@ Public Class Frm_UpDate
             s = ""
             For Each xn In xnList
                 If xn.NodeType = XmlNodeType.Element Then
-                    If xn.Attributes.Item("time") IsNot Nothing Then
-                        s = xn.Attributes.Item("time").Value
+                    If xn.Attributes.ItemOf("time") IsNot Nothing Then
+                        s = xn.Attributes.ItemOf("time").Value
                     Else
                         s = ""
                     End If
