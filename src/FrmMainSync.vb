@@ -1,0 +1,3 @@
+Public Class FrmMainSync
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_AIN24_1_Basic
+
+End Class

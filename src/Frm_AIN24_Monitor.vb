@@ -1,0 +1,3 @@
+Public Class Frm_AIN24_Monitor
+
+End Class

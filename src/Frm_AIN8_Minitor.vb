@@ -1,0 +1,3 @@
+Public Class Frm_AIN8_Minitor
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_ATS1
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_DIN16
+
+End Class

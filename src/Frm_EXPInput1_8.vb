@@ -1,0 +1,3 @@
+Public Class Frm_EXPInput1_8
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_EXPInput9_16
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_EXPMonitorMIO19
+
+End Class

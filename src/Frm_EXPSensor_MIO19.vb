@@ -1,0 +1,3 @@
+Public Class Frm_EXPSensor_MIO19
+
+End Class

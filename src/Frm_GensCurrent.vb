@@ -1,0 +1,3 @@
+Public Class Frm_GensCurrent
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_Input_MIO19
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_Loads_HGM9300MPU
+
+End Class

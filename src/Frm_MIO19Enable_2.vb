@@ -1,0 +1,3 @@
+Public Class Frm_MIO19Enable_2
+
+End Class

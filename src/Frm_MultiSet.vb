@@ -1,0 +1,3 @@
+Public Class Frm_MultiSet
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_Out_Delay_User
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_Out_Relay_Com
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_Out_Relay_MIO19
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_Sensor_Temp
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_Stop
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Frm_实时1
+
+End Class

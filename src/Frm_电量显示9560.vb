@@ -1,0 +1,3 @@
+Public Class Frm_电量显示9560
+
+End Class

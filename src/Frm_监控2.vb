@@ -1,0 +1,3 @@
+Public Class Frm_监控2
+
+End Class

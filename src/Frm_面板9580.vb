@@ -1,0 +1,3 @@
+Public Class Frm_面板9580
+
+End Class

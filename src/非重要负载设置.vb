@@ -1,0 +1,3 @@
+Public Class 非重要负载设置
+
+End Class
