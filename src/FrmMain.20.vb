@@ -20,6 +20,9 @@ Partial Public Class FrmMain
             Case Else
                 SetUILanguage(Language.简体中文, "zh-CN")
         End Select
+    End Sub
+
+    Private Sub FrmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If TreeView1.Nodes.Count > 0 Then
             TreeView1.Nodes(0).Expand()
             TreeView1.SelectedNode = TreeView1.Nodes(0)
@@ -80,6 +83,22 @@ Partial Public Class FrmMain
         Com_Err = False
         WorkNum = 0
         ComCheck()
+    End Sub
+
+    ''' <summary>
+    ''' Every request goes to ModAddr, which nothing else sets: the toolbar's address box beside the
+    ''' port list holds it.
+    ''' </summary>
+    Private Sub ToolStripTextBox3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox3.TextChanged
+        If IsNumeric(ToolStripTextBox3.Text) AndAlso Val(ToolStripTextBox3.Text) >= 0 AndAlso Val(ToolStripTextBox3.Text) <= 247 Then
+            ModAddr = Val(ToolStripTextBox3.Text)
+        End If
+    End Sub
+
+    ''' <summary>The toolbar's connect button opens the link again at WorkMain's step 1.</summary>
+    Private Sub ToolStripButton7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
+        Com_Err = False
+        WorkNum = 0
     End Sub
 
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click

@@ -744,7 +744,9 @@ Partial Public Class FrmMain
         Label1.Text = frmText '显示标题栏文本
 
         fr.AutoScroll = True '自动滚动
-        fr.AutoSize = True '自动适应大小
+        ' A maximized page fills the client area; under Mono an auto-sized maximized MDI child is laid
+        ' out without end, so the page is not auto-sized.
+        fr.AutoSize = False '自动适应大小
         fr.AutoSizeMode = AutoSizeMode.GrowAndShrink '大小调节模式
         ' The page is embedded as an MDI child of this window. The control box is removed so the
         ' operator cannot close or resize it on its own.

@@ -107,7 +107,7 @@ Partial Public Class FrmMain
         Label1.Text = 系统工具TToolStripMenuItem.Text
         Text = Define.InitValue(0) & "  V" & Application.ProductVersion
         Define.fr.AutoScroll = True
-        Define.fr.AutoSize = True
+        Define.fr.AutoSize = False
         Define.fr.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
         Define.fr.MdiParent = Me
 
@@ -173,7 +173,7 @@ Partial Public Class FrmMain
                     Define.fr.Text = "Data Calibrate"
                     Label1.Text = "Data Calibrate"
                     Define.fr.AutoScroll = True
-                    Define.fr.AutoSize = True
+                    Define.fr.AutoSize = False
                     Define.fr.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
                     Define.fr.MdiParent = Me
 

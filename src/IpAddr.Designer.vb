@@ -20,11 +20,11 @@ Partial Class IpAddr
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.TextBox1 = New System.Windows.Forms.TextBox
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.LblDot1 = New System.Windows.Forms.Label
         Me.TextBox2 = New System.Windows.Forms.TextBox
-        Me.Label2 = New System.Windows.Forms.Label
+        Me.LblDot2 = New System.Windows.Forms.Label
         Me.TextBox3 = New System.Windows.Forms.TextBox
-        Me.Label3 = New System.Windows.Forms.Label
+        Me.LblDot3 = New System.Windows.Forms.Label
         Me.TextBox4 = New System.Windows.Forms.TextBox
         Me.SuspendLayout()
         '
@@ -37,13 +37,13 @@ Partial Class IpAddr
         Me.TextBox1.TabIndex = 0
         Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Label1
+        'LblDot1
         '
-        Me.Label1.Location = New System.Drawing.Point(30, 0)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(8, 21)
-        Me.Label1.Text = "."
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.LblDot1.Location = New System.Drawing.Point(30, 0)
+        Me.LblDot1.Name = "LblDot1"
+        Me.LblDot1.Size = New System.Drawing.Size(8, 21)
+        Me.LblDot1.Text = "."
+        Me.LblDot1.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
         'TextBox2
         '
@@ -54,13 +54,13 @@ Partial Class IpAddr
         Me.TextBox2.TabIndex = 1
         Me.TextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Label2
+        'LblDot2
         '
-        Me.Label2.Location = New System.Drawing.Point(68, 0)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(8, 21)
-        Me.Label2.Text = "."
-        Me.Label2.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.LblDot2.Location = New System.Drawing.Point(68, 0)
+        Me.LblDot2.Name = "LblDot2"
+        Me.LblDot2.Size = New System.Drawing.Size(8, 21)
+        Me.LblDot2.Text = "."
+        Me.LblDot2.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
         'TextBox3
         '
@@ -71,13 +71,13 @@ Partial Class IpAddr
         Me.TextBox3.TabIndex = 2
         Me.TextBox3.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Label3
+        'LblDot3
         '
-        Me.Label3.Location = New System.Drawing.Point(106, 0)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(8, 21)
-        Me.Label3.Text = "."
-        Me.Label3.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.LblDot3.Location = New System.Drawing.Point(106, 0)
+        Me.LblDot3.Name = "LblDot3"
+        Me.LblDot3.Size = New System.Drawing.Size(8, 21)
+        Me.LblDot3.Text = "."
+        Me.LblDot3.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
         'TextBox4
         '
@@ -91,11 +91,11 @@ Partial Class IpAddr
         'IpAddr
         '
         Me.Controls.Add(Me.TextBox1)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.LblDot1)
         Me.Controls.Add(Me.TextBox2)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.LblDot2)
         Me.Controls.Add(Me.TextBox3)
-        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.LblDot3)
         Me.Controls.Add(Me.TextBox4)
         Me.Name = "IpAddr"
         Me.Size = New System.Drawing.Size(144, 21)
@@ -104,10 +104,10 @@ Partial Class IpAddr
 
     End Sub
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LblDot1 As System.Windows.Forms.Label
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LblDot2 As System.Windows.Forms.Label
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
-    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents LblDot3 As System.Windows.Forms.Label
     Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
 End Class
