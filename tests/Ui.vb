@@ -6,7 +6,6 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
     Private ReadOnly host As Form = StartHost()
-    Private WithEvents answerer As Windows.Forms.Timer
     ''' <summary>The texts of the message boxes answered since the last Run started.</summary>
     Public ReadOnly Messages As New List(Of String)
 
@@ -16,7 +15,11 @@ Public Module Ui
         Dim t As New Thread(Sub()
                                 created = New Form With {.ShowInTaskbar = False, .Opacity = 0}
                                 Dim handle = created.Handle
-                                answerer = New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                                ' Only locals here: the module's fields wait for this start to end.
+                                Dim answerer As New Windows.Forms.Timer With {.Interval = 50}
+                                AddHandler answerer.Tick, AddressOf Answer
+                                answerer.Start()
+                                created.Tag = answerer
                                 ready.Set()
                                 Application.Run()
                             End Sub)
@@ -28,7 +31,7 @@ Public Module Ui
     End Function
 
     ''' <summary>Runs action on the UI thread and returns when it is done, rethrowing its failure.</summary>
-    Public Sub Run(ByVal action As Action)
+    Public Sub Run(ByVal action As System.Action)
         Messages.Clear()
         Dim failure As Exception = Nothing
         host.Invoke(New MethodInvoker(Sub()
@@ -65,10 +68,12 @@ Public Module Ui
     ''' Message boxes run their own loop on the UI thread, where this timer still ticks: it notes
     ''' each box's text and presses its default button.
     ''' </summary>
-    Private Sub answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerer.Tick
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                Messages.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text).Concat({f.Text})))
+                ' Mono's message box draws its text itself and keeps it in a private field.
+                Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Messages.Add(f.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(f))))
                 If f.AcceptButton IsNot Nothing Then
                     f.AcceptButton.PerformClick()
                 Else

@@ -3,5 +3,5 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/HGM8100N.Tests.vbproj -nologo -v q
-MONO_IOMAP=all xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
-  tests/bin/Debug/net48/HGM8100N.Tests.dll
+cd tests/bin/Debug/net48
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe HGM8100N.Tests.dll -parallel none "$@"
