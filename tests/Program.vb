@@ -27,6 +27,10 @@ Public Module Program
             HGM8100N.My.MyProject.Forms.FrmMain.Close()
             HGM8100N.My.MyProject.Forms.FrmMain = Nothing
         End If
+        Define.fr.Close()
+        Define.WorkNum = 0
+        Define.ComCmd = New Define.Cmd
+        Define.Com_Err = False
         If Define.COM.IsOpen Then Define.COM.Close()
         If Define.TCPClient IsNot Nothing Then Define.TCPClient.DisConnect() : Define.TCPClient = Nothing
     End Sub

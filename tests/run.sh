@@ -3,5 +3,7 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/HGM8100N.Tests.vbproj -nologo -v q
+# The serial-line tests open a pseudo-terminal, which Mono's SerialPort opens only with the shim.
+gcc -shared -fPIC -o tests/bin/ptyshim.so stubs/ptyshim/ptyshim.c -ldl
 cd tests/bin/Debug/net48
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe HGM8100N.Tests.dll -parallel none "$@"
+LD_PRELOAD=$PWD/../../ptyshim.so MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe HGM8100N.Tests.dll -parallel none "$@"
