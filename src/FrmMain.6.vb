@@ -132,8 +132,10 @@ Partial Public Class FrmMain
                         If i <= 143 Then
                             GetNameNum = i
                             Select Case i
+                                ' Registers 77, 44 and 134 of these models hold values past the ends of these
+                                ' tables; as the monitor's range-checked lookups do, such a value keeps its number.
                                 Case 0, 77
-                                    ErroInfo = GetName(i) & "=" & MainsType_C(IndataConfig(i))
+                                    If IndataConfig(i) <= UBound(MainsType_C) Then ErroInfo = GetName(i) & "=" & MainsType_C(IndataConfig(i))
                                 Case 5, 8, 12, 16, 20, 24, 25, 45, 48, 51, 55, 60, 64, 68, 83, 86, 89, 92, 95, 98, 102, 106, 110, 114, 115, 119, 125, 130, 139, 140
                                     If IndataConfig(i) = 0 Then
                                         ErroInfo = GetName(i) & "=不使能"
@@ -141,7 +143,7 @@ Partial Public Class FrmMain
                                         ErroInfo = GetName(i) & "=使能"
                                     End If
                                 Case 44, 121, 129, 134
-                                    ErroInfo = GetName(i) & "=" & Action_C(IndataConfig(i))
+                                    If IndataConfig(i) <= UBound(Action_C) Then ErroInfo = GetName(i) & "=" & Action_C(IndataConfig(i))
                                 Case 39
                                     ErroInfo = GetName(i) & "=" & EngineType_C(IndataConfig(i))
                                 Case 73
@@ -300,7 +302,7 @@ Partial Public Class FrmMain
                             GetNameNum = i
                             Select Case i
                                 Case 0, 77
-                                    ErroInfo = GetName(i) & "=" & MainsType_E(IndataConfig(i))
+                                    If IndataConfig(i) <= UBound(MainsType_TW) Then ErroInfo = GetName(i) & "=" & MainsType_TW(IndataConfig(i))
                                 Case 5, 8, 12, 16, 20, 24, 25, 45, 48, 51, 55, 60, 64, 68, 83, 86, 89, 92, 95, 98, 102, 106, 110, 114, 115, 119, 125, 130, 139, 140
                                     If IndataConfig(i) = 0 Then
                                         ErroInfo = GetName(i) & "=不使能"
@@ -308,7 +310,7 @@ Partial Public Class FrmMain
                                         ErroInfo = GetName(i) & "=使能"
                                     End If
                                 Case 44, 121, 129, 134
-                                    ErroInfo = GetName(i) & "=" & Action_TW(IndataConfig(i))
+                                    If IndataConfig(i) <= UBound(Action_TW) Then ErroInfo = GetName(i) & "=" & Action_TW(IndataConfig(i))
                                 Case 39
                                     ErroInfo = GetName(i) & "=" & EngineType_TW(IndataConfig(i))
                                 Case 73
@@ -459,7 +461,7 @@ Partial Public Class FrmMain
                             GetNameNum = i
                             Select Case i
                                 Case 0, 77
-                                    ErroInfo = GetName(i) & "=" & MainsType_E(IndataConfig(i))
+                                    If IndataConfig(i) <= UBound(MainsType_E) Then ErroInfo = GetName(i) & "=" & MainsType_E(IndataConfig(i))
                                 Case 5, 8, 12, 16, 20, 24, 25, 45, 48, 51, 55, 60, 64, 68, 83, 86, 89, 92, 95, 98, 102, 106, 110, 114, 115, 119, 125, 130, 139, 140
                                     If IndataConfig(i) = 0 Then
                                         ErroInfo = GetName(i) & "=Disable"
@@ -467,7 +469,7 @@ Partial Public Class FrmMain
                                         ErroInfo = GetName(i) & "=Enable"
                                     End If
                                 Case 44, 121, 129, 134
-                                    ErroInfo = GetName(i) & "=" & Action_E(IndataConfig(i))
+                                    If IndataConfig(i) <= UBound(Action_E) Then ErroInfo = GetName(i) & "=" & Action_E(IndataConfig(i))
                                 Case 39
                                     ErroInfo = GetName(i) & "=" & EngineType_E(IndataConfig(i))
                                 Case 73
@@ -797,12 +799,12 @@ Partial Public Class FrmMain
         End Try
         '打印
         Try
-            ' The reader's encoding follows the same language test as the text: GB2312 for
-            ' Simplified, Big5 for Traditional, and the StreamReader default for English.
+            ' FileOpen and Print wrote the file in the system's default encoding (UTF-8 under
+            ' Mono), so the Chinese texts are read back in that same encoding.
             If CDbl(InitValue(1)) = 0 Then
-                streamToPrint = New StreamReader(Application.StartupPath & "\PrintConfigHGM7XXXTemp.hgm", System.Text.Encoding.GetEncoding("GB2312"))
+                streamToPrint = New StreamReader(Application.StartupPath & "\PrintConfigHGM7XXXTemp.hgm", System.Text.Encoding.Default)
             ElseIf CDbl(InitValue(1)) = 2 Then
-                streamToPrint = New StreamReader(Application.StartupPath & "\PrintConfigHGM7XXXTemp.hgm", System.Text.Encoding.GetEncoding("big5"))
+                streamToPrint = New StreamReader(Application.StartupPath & "\PrintConfigHGM7XXXTemp.hgm", System.Text.Encoding.Default)
             Else
                 streamToPrint = New StreamReader(Application.StartupPath & "\PrintConfigHGM7XXXTemp.hgm")
             End If

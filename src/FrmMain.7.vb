@@ -16,6 +16,11 @@ Partial Public Class FrmMain
         Dim ypos As Single = 0.0F
         Dim line As String = Nothing
 
+        ' Mono's libgdiplus places text in points (1/72 inch) whatever the page unit, while this
+        ' layout counts in the hundredths of an inch of MarginBounds: scaling the world by 0.72
+        ' puts the lines where the layout means them (the letters shrink by as much). Mono keeps
+        ' one Graphics for all pages, so the scale is set, not multiplied.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then ev.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
         '计算页码
         linesPerPage = 2 * (CInt(ev.MarginBounds.Height / printFont.GetHeight(ev.Graphics)) + 7)
         ' PageNum counts up across the PrintPage calls of a print job, and the header shows it.

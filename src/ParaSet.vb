@@ -250,28 +250,32 @@ Public Module ParaSet
     Public MainState_TW() As String = {"正常", "", "停機"}
     Public MainState_E() As String = {"Normal", "", "Stop"}
 
-    ' No text for these is in the code: remote start state (HGM9560_Monitor, RealTimeData(144)),
-    ' engine type, input active level and range, output active level, percentage sensor curve
-    ' and power-on mode (printout). They stay empty until their texts are known.
+    ' No text for the remote start state (HGM9560_Monitor, RealTimeData(144)) is in the code.
     Public RemoteStartState_C() As String = {}
     Public RemoteStartState_TW() As String = {}
     Public RemoteStartState_E() As String = {}
-    Public EngineType_C() As String = {}
-    Public EngineType_TW() As String = {}
-    Public EngineType_E() As String = {}
-    Public InputAv_C() As String = {}
-    Public InputAv_TW() As String = {}
-    Public InputAv_E() As String = {}
-    Public InputRanage_C() As String = {}
-    Public InputRanage_TW() As String = {}
-    Public InputRanage_E() As String = {}
+    ' Engine type (register 39), power-on mode (142), input active level (534, 549, ...) and
+    ' input range (535, 550, ...) in the printout: the code holds no text for their values, so
+    ' each entry is its own number, as far as the models' default configurations reach (39 and
+    ' 142 hold 1, the input ranges up to 2).
+    Public EngineType_C() As String = {"0", "1"}
+    Public EngineType_TW() As String = EngineType_C
+    Public EngineType_E() As String = EngineType_C
+    Public ShangDianModule_C() As String = {"0", "1"}
+    Public ShangDianModule_TW() As String = ShangDianModule_C
+    Public ShangDianModule_E() As String = ShangDianModule_C
+    Public InputAv_C() As String = {"0"}
+    Public InputAv_TW() As String = InputAv_C
+    Public InputAv_E() As String = InputAv_C
+    Public InputRanage_C() As String = {"0", "1", "2"}
+    Public InputRanage_TW() As String = InputRanage_C
+    Public InputRanage_E() As String = InputRanage_C
+    ' The printout never reaches these two: its slot map skips registers 398, 445 and 488, and
+    ' its output branch (684 to 695) sits under a test no register passes. They stay empty.
     Public OutputAv_C() As String = {}
     Public OutputAv_TW() As String = {}
     Public OutputAv_E() As String = {}
     Public Percentage_C() As String = {}
     Public Percentage_TW() As String = {}
     Public Percentage_E() As String = {}
-    Public ShangDianModule_C() As String = {}
-    Public ShangDianModule_TW() As String = {}
-    Public ShangDianModule_E() As String = {}
 End Module
