@@ -28,6 +28,9 @@ Public Module Program
             HGM8100N.My.MyProject.Forms.FrmMain = Nothing
         End If
         Define.fr.Close()
+        ' Works fills these once a process in the program; a test's next start fills them anew.
+        Define.specialchar.Clear()
+        Define.OperatePower = 0
         Define.WorkNum = 0
         Define.ComCmd = New Define.Cmd
         Define.Com_Err = False
