@@ -11,17 +11,11 @@ Public Class PageTests
     Private ReadOnly typed As New Queue(Of String)
     Private typist As Windows.Forms.Timer
 
-    Public Sub New()
-        ' getCharDZ adds the special glyphs to one dictionary at each start; the program starts once.
-        Define.specialchar.Clear()
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Ui.Run(Sub()
                    If typist IsNot Nothing Then typist.Dispose()
                    Program.Stop()
-                   ' The level and the passwords outlive the window; the next test starts with none.
-                   Define.OperatePower = 0
+                   ' The passwords outlive the window; the next test starts with none.
                    HGM8100N.My.MySettings.Default.Technician1 = ""
                    HGM8100N.My.MySettings.Default.Technician2 = ""
                    HGM8100N.My.MySettings.Default.Engineer = ""
