@@ -36,6 +36,10 @@ Public Class Frm_EXPSensorAIN8
         Curve_CommBox = ComboBox2
         ' The editor gives FrmMain back when it closes.
         FrmMain.Enabled = False
-        Frm_curve8_8100Z.Show()
+        CurveEditor().Show()
     End Sub
+
+    Protected Overridable Function CurveEditor() As Form
+        Return Frm_curve8_8100Z
+    End Function
 End Class
