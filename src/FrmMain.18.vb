@@ -428,7 +428,7 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' This is a new configuration for HGM8110LT.
     ''' </summary>
-    Private Sub LTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM8110LTToolStripMenuItem.Click
+    Private Sub LTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM8110LTToolStripMenuItem.Click, HGM8110LTToolStripMenuItem2.Click
         If MsgBox(Info(ParaSet.info_Text.新建), MsgBoxStyle.Exclamation + MsgBoxStyle.OkCancel, Info(ParaSet.info_Text.警告)) = MsgBoxResult.Cancel Then Exit Sub
         fr.Close()
         InitValue(0) = "HGM8110LT"
@@ -449,7 +449,7 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' This is a new configuration for HGM8120LT.
     ''' </summary>
-    Private Sub HGM8120LTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM8120LTToolStripMenuItem.Click
+    Private Sub HGM8120LTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM8120LTToolStripMenuItem.Click, HGM8120LTToolStripMenuItem2.Click
         If MsgBox(Info(ParaSet.info_Text.新建), MsgBoxStyle.Exclamation + MsgBoxStyle.OkCancel, Info(ParaSet.info_Text.警告)) = MsgBoxResult.Cancel Then Exit Sub
         fr.Close()
         InitValue(0) = "HGM8120LT"
@@ -468,9 +468,9 @@ Partial Public Class FrmMain
         TreeView1.SelectedNode = TreeView1.Nodes(0).Nodes(0)
     End Sub
     ''' <summary>
-    ''' This switches to HGM8110LT and is shared by two menu items.
+    ''' This switches to HGM8110LT (Options > Module).
     ''' </summary>
-    Private Sub HGM8110LTToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM8110LTToolStripMenuItem1.Click, HGM8110LTToolStripMenuItem2.Click
+    Private Sub HGM8110LTToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM8110LTToolStripMenuItem1.Click
         InitValue(0) = "HGM8110LT"
         SetCurrentControl()
         Me.Text = InitValue(0) & "  V" & Application.ProductVersion
@@ -480,9 +480,9 @@ Partial Public Class FrmMain
         TreeView1.SelectedNode = TreeView1.Nodes(0)
     End Sub
     ''' <summary>
-    ''' This switches to HGM8120LT and is shared by two menu items.
+    ''' This switches to HGM8120LT (Options > Module).
     ''' </summary>
-    Private Sub HGM8120LTToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM8120LTToolStripMenuItem1.Click, HGM8120LTToolStripMenuItem2.Click
+    Private Sub HGM8120LTToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM8120LTToolStripMenuItem1.Click
         InitValue(0) = "HGM8120LT"
         SetCurrentControl()
         Me.Text = InitValue(0) & "  V" & Application.ProductVersion

@@ -1,5 +1,3 @@
-Imports System.IO.Ports
-
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
@@ -112,29 +110,44 @@ Partial Public Class FrmMain
 
     ''' <summary>
     ''' Reads a file that SaveFile wrote: the model line, then one line per setting code in the
-    ''' same order, then the PLC section. A label line stands for its code: below &amp;H2C9 for the
-    ''' ten codes of its range, above for its own code only, as SaveFile writes them; its text goes
-    ''' back into IndataConfig through string_Conversion_A. Returns False when the file is not
-    ''' such a file or a line cannot be read.
+    ''' same order, then the PLC section. Where SaveFile writes a label's text in place of a code
+    ''' (the codes listed below, as SaveFile's branches name them), the text goes back into
+    ''' IndataConfig through string_Conversion_A: below &amp;H2C9 the line stands for the label's
+    ''' ten codes, above for its first code only. Returns False, with nothing changed, for a file
+    ''' that does not begin as SaveFile's files do or names a model SetCurrentControl does not
+    ''' know, and False when a line cannot be read.
     ''' </summary>
     Public Function OpenFile(ByVal FileName As String) As Boolean
         Try
             Dim lines() As String = IO.File.ReadAllLines(FileName)
-            If lines.Length < 2 Or Not lines(0).StartsWith("File version=") Then Return False
-            fr.Close()
+            If lines.Length < 2 OrElse Not lines(0).StartsWith("File version=") Then Return False
+            Dim model As String = InitValue(0)
             InitValue(0) = Mid(lines(1), InStr(lines(1), "=") + 1)
             SetCurrentControl()
+            ' An unknown model leaves ConfigControl as it was.
+            If ConfigControl.ConName <> InitValue(0) Then
+                InitValue(0) = model
+                Return False
+            End If
+            fr.Close()
             Dim codenum As Integer = 0
             Dim n As Integer = 2
             While n < lines.Length And codenum <= &HD76
                 Dim value As String = Mid(lines(n), InStr(lines(n), "=") + 1)
-                If IsNumeric(value) Then
-                    IndataConfig(codenum) = CUShort(value)
-                    codenum += 1
-                Else
-                    string_Conversion_A(value, codenum)
-                    codenum += IIf(codenum < &H2C9, 10, 1)
-                End If
+                Select Case codenum
+                    Case &H150, &H183, &H1AE, &H1DD, &H208, &H21A, &H229, &H238, &H247, &H256, &H265, &H274, &H283, &H292, &H2A1, &H2B0, &H2BF
+                        string_Conversion_A(value, codenum)
+                        codenum += 10
+                    Case &H677, &H6A2, &H6CD, &H6F8, &H723, &H74E, &H779, &H7A4, &H7CF, &H7FA,
+                         &H82D, &H858, &H883, &H8AE, &H8D9, &H904, &H92F, &H95A, &H985, &H9B0,
+                         &HAD2, &HADC, &HAE6, &HAF0, &HAFA, &HB04, &HB0E, &HB18, &HB84, &HBAF, &HBDA, &HC8F, &HCBA, &HCE5,
+                         &HBE9, &HBF8, &HC07, &HC16, &HC25, &HC34, &HC43, &HC52, &HCF4, &HD03, &HD12, &HD21, &HD30, &HD3F, &HD4E, &HD5D
+                        string_Conversion_A(value, codenum)
+                        codenum += 1
+                    Case Else
+                        IndataConfig(codenum) = CUShort(value)
+                        codenum += 1
+                End Select
                 n += 1
             End While
             For n = n To lines.Length - 1
@@ -146,7 +159,12 @@ Partial Public Class FrmMain
                 ElseIf key.StartsWith("Counter") Then
                     PLC_Counter_Data(index) = value
                 ElseIf key.StartsWith("Function") Then
-                    PLC_Function_Data(index) = value
+                    ' SaveFile writes function k's label in place of byte 10 + 30 * (k - 1).
+                    If index Mod 30 = 10 Then
+                        String_Conversion_Postion_PLC(value, index)
+                    Else
+                        PLC_Function_Data(index) = value
+                    End If
                 ElseIf key = "PLC数量" Then
                     PLC_Count = value
                     ReDim PLC_Logic_Data(Math.Max(PLC_Count, 1) - 1, 1)
