@@ -8,20 +8,8 @@ Imports HGM8100N
 Public Class MainWindowTests
     Implements IDisposable
 
-    ''' <summary>
-    ''' Works (FrmMain's Load) adds the special glyphs to Define.specialchar, which outlives a
-    ''' window: a second start in one process would add them twice and end Load there. So each
-    ''' test starts and leaves it empty.
-    ''' </summary>
-    Public Sub New()
-        Ui.Run(Sub() Define.specialchar.Clear())
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(Sub()
-                   Program.Stop()
-                   Define.specialchar.Clear()
-               End Sub)
+        Ui.Run(Sub() Program.Stop())
     End Sub
 
     ''' <summary>The leaf items of a menu, a sub-menu's items in place of the sub-menu.</summary>
@@ -196,7 +184,6 @@ Public Class MainWindowTests
                    Program.Stop()
 
                    HGM8100N.My.MySettings.Default.Reload()
-                   Define.specialchar.Clear()
                    Dim again = HGM8100N.My.MyProject.Forms.FrmMain
                    again.Show()
                    Assert.StartsWith("HGM8120Z  V", again.Text)

@@ -8,16 +8,8 @@ Imports HGM8100N
 Public Class ModelTests
     Implements IDisposable
 
-    ''' <summary>Works adds the special glyphs once a start; see MainWindowTests.New.</summary>
-    Public Sub New()
-        Ui.Run(Sub() Define.specialchar.Clear())
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(Sub()
-                   Program.Stop()
-                   Define.specialchar.Clear()
-               End Sub)
+        Ui.Run(Sub() Program.Stop())
     End Sub
 
     <Fact>
