@@ -401,6 +401,20 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
     End Sub
 
     ''' <summary>
+    ''' As on the AC calibration page, WorkMain's step 10 reads the calibration block while the page
+    ''' is open; the reference values entered are kept between openings.
+    ''' </summary>
+    Private Sub Frm_Calibrate_VoltCurrent_DC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LoadXSValue()
+        ComCmd.ReadJZData = True
+    End Sub
+
+    Private Sub Frm_Calibrate_VoltCurrent_DC_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        SaveXSValue()
+        ComCmd.ReadJZData = False
+    End Sub
+
+    ''' <summary>
     ''' Each control must be paired with the same field here and in SaveXSValue. Setting Value
     ''' outside the control's Minimum..Maximum throws ArgumentOutOfRangeException.
     ''' </summary>

@@ -1120,6 +1120,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         '
         'Timer1
         '
+        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 500
         '
         'Frm_Calibrate_VoltCurrent_DC

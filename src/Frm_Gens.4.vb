@@ -80,6 +80,10 @@ Partial Public Class Frm_Gens
                 NumericUpDown19.ValueChanged, NumericUpDown18.ValueChanged, NumericUpDown17.ValueChanged, NumericUpDown16.ValueChanged, _
                 NumericUpDown15.ValueChanged, NumericUpDown14.ValueChanged, NumericUpDown13.ValueChanged, NumericUpDown12.ValueChanged, _
                 NumericUpDown11.ValueChanged, NumericUpDown1.ValueChanged
+        ' Mono's TrackBar checks its range even between the designer's BeginInit and EndInit, where
+        ' some number boxes get their values before their bars get their ranges: the bars follow
+        ' the boxes from the page's creation on (Load fills both).
+        If Not IsHandleCreated Then Exit Sub
         Dim tmp As System.Windows.Forms.NumericUpDown = DirectCast(sender, System.Windows.Forms.NumericUpDown)
         ' Dispatch is by control name, so renaming a number box in the designer silently stops it
         ' from moving its track bar. Each box's range must lie inside its track bar's range,

@@ -254,8 +254,8 @@ Public Class Frm_Translate
                 End If
                 FillDataGridView(aStr, 2)
                 ' The file name without its folder and ".lang" becomes the translation column
-                ' header.
-                LanguageNameStr = fileDlg.FileName.Substring(fileDlg.FileName.LastIndexOf("\") + 1).Replace(".lang", "").ToString
+                ' header; the folder ends at the system's separator ("/" under Mono).
+                LanguageNameStr = fileDlg.FileName.Substring(fileDlg.FileName.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1).Replace(".lang", "").ToString
                 Column2.HeaderText = LanguageNameStr
 
                 FileClose(filenum)

@@ -7,7 +7,7 @@ Partial Public Class Frm_实时_8110ZDC
     ''' Alarm lists from the previous pass, one row per severity, kept so that each list box is
     ''' rebuilt only when its contents change.
     ''' </summary>
-    Public ActionStr(,) As String
+    Public ActionStr(5, 50) As String
     Friend WithEvents ListBox5 As System.Windows.Forms.ListBox
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents Label45 As System.Windows.Forms.Label

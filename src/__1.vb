@@ -97,6 +97,14 @@ Partial Public Class Frm_实时_8110ZDC
 
     End Sub
 
+    ' Load starts this timer: like the module monitor's it keeps the real-time read going and
+    ' refreshes the alarm lists and the input/output names.
+    Private Sub TmrDisplay_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TmrDisplay.Tick
+        ComCmd.RModeConfig = True       '设置开始读寄存器，不能删除
+        AlarmsDisplay()                 '报警状态
+        InputOutput()                   '输入输出
+    End Sub
+
 
     '输入输出口
     Private Sub InputOutput()
