@@ -329,6 +329,10 @@ Partial Public Class FrmMain
 
 #Region "TreeLanguage()"
     Public Sub TreeLanguage()
+        ' Mono's Nodes.Clear selects the next root as it removes the selected one, and
+        ' TreeView1_AfterSelect then reaches for roots already gone; with no selection it selects
+        ' none.
+        TreeView1.SelectedNode = Nothing
         ' The match is an exact string on the model name. An unlisted name builds no tree and
         ' leaves the current one unchanged.
         Select Case Define.InitValue(0)

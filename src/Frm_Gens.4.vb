@@ -80,6 +80,7 @@ Partial Public Class Frm_Gens
                 NumericUpDown19.ValueChanged, NumericUpDown18.ValueChanged, NumericUpDown17.ValueChanged, NumericUpDown16.ValueChanged, _
                 NumericUpDown15.ValueChanged, NumericUpDown14.ValueChanged, NumericUpDown13.ValueChanged, NumericUpDown12.ValueChanged, _
                 NumericUpDown11.ValueChanged, NumericUpDown1.ValueChanged
+        If Not IsHandleCreated Then Return ' the designer sets boxes before their track bars' ranges, which Mono's TrackBar checks
         Dim tmp As System.Windows.Forms.NumericUpDown = DirectCast(sender, System.Windows.Forms.NumericUpDown)
         ' Dispatch is by control name, so renaming a number box in the designer silently stops it
         ' from moving its track bar. Each box's range must lie inside its track bar's range,

@@ -2,7 +2,7 @@ Imports System
 Partial Public Class HGM9560_Monitor
     Inherits System.Windows.Forms.Form
 
-    Public ActionStr(,) As String
+    Public ActionStr(5, 50) As String
 
     Public Sub AlarmsDisplay()
         Dim i, j As UShort

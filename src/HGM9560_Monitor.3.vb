@@ -10,7 +10,9 @@ Partial Public Class HGM9560_Monitor
         Type_Display()
 
         Dim i As Byte = 0
-        Dim j As Byte
+        ' Not Byte: a state table may be empty (ParaSet has no remote start texts), and a Byte cannot
+        ' run to UBound -1.
+        Dim j As Integer
         ' If either error flag is set, every reading is replaced by a placeholder and the method
         ' returns before any RealTimeData index is read. The alarm, input/output and type updates
         ' above have already run by then.

@@ -652,7 +652,10 @@ Module WorkMain
 
                     ' Permission differs by operation. Configuration writes allow levels 1, 2, 4
                     ' and 5 and prompt at 0 or 3. Clearing events allows 1 to 5. Calibration
-                    ' writes allow 1, 3, 4 and 5 and prompt at 0 or 2.
+                    ' writes allow 1, 3, 4 and 5 and prompt at 0 or 2. Mono's ShowDialog disables
+                    ' the main window, which raises the page's EnabledChanged: with the flag cleared
+                    ' first the page keeps the operator's edits instead of reloading the values read.
+                    ReadWriteFlag = False
                     If OperatePower = 0 Or OperatePower = 3 Then
                         InPW.ShowDialog()
                     End If
