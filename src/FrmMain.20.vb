@@ -41,7 +41,8 @@ Partial Public Class FrmMain
         Try
             HGM7200_Main()
         Finally
-            TmrMain.Enabled = True
+            ' A window closed during the step stays stopped.
+            If Not IsDisposed Then TmrMain.Enabled = True
         End Try
     End Sub
 

@@ -11,11 +11,7 @@ Public Class OutsidePartsTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(Sub()
-                   Program.Stop()
-                   ' Works fills this table once a run; the next start in this run fills it anew.
-                   specialchar.Clear()
-               End Sub)
+        Ui.Run(Sub() Program.Stop())
     End Sub
 
     ''' <summary>

@@ -21,8 +21,13 @@ Public Module Program
         Return main
     End Function
 
-    ''' <summary>Closes the main window (it saves the settings) so the next test starts anew.</summary>
+    ''' <summary>
+    ''' Closes the main window (it saves the settings) so the next test starts anew. Called while a
+    ''' step of the worker waits for a reply (a test's call runs inside that wait), it also ends
+    ''' the wait, so the step gives up at once.
+    ''' </summary>
     Public Sub [Stop]()
+        Define.Tmr_Rxd_Flag = True
         If HGM8100N.My.MyProject.Forms.m_FrmMain IsNot Nothing Then
             HGM8100N.My.MyProject.Forms.FrmMain.Close()
             HGM8100N.My.MyProject.Forms.FrmMain = Nothing
