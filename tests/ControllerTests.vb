@@ -20,6 +20,22 @@ Public Class ControllerTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Runs the test's part on the UI thread and closes the program at its end. The UI thread
+    ''' runs Ui.Run's code from whatever loop is pumping, also from a WorkMain step's wait for a
+    ''' reply (ReadWriteData pumps messages): closing the program here, where no step is under way,
+    ''' keeps the next Ui.Run from landing inside a step that then waits for it to end.
+    ''' </summary>
+    Private Shared Sub InProgram(ByVal action As System.Action)
+        Ui.Run(Sub()
+                   Try
+                       action()
+                   Finally
+                       Program.Stop()
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>Writes one register of the stand-in with a Modbus TCP request of its own (function 6).</summary>
     Private Shared Sub WriteRegister(ByVal address As Integer, ByVal value As Integer)
         Modbus(6, address, value)
@@ -119,20 +135,20 @@ Public Class ControllerTests
     Public Sub OverTcpTheProgramReadsTheModelAndTheConfigurationThatThePagesShow()
         Using standIn As New StandIn("--model HGM8152 --version 52 --usb off")
             SeedGenerator()
-            Ui.Run(Sub()
-                       Dim main = Program.Start("HGM8110V/L/CAN", "0", "TCP/IP")
-                       Assert.True(Connected(8152))
-                       main.读取配置RToolStripMenuItem.PerformClick()
-                       Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 20000))
-                       Assert.Equal(Common.Info(ParaSet.info_Text.提示) & ": " & Common.Info(ParaSet.info_Text.读取配置完成), Ui.Messages(0))
-                       Assert.Equal("HGM8152", Define.InitValue(0))
-                       Assert.Equal(231, CInt(Define.IndataConfig(90)))
-                       main.TreeView1.SelectedNode = FindNode(main.TreeView1.Nodes, "发电机设置", "发电机选项")
-                       Ui.Pump(200)
-                       Dim page = HGM8100N.My.MyProject.Forms.Frm_Gens
-                       Assert.Same(page, Define.fr)
-                       Assert.Equal("231V", page.Label21.Text)
-                   End Sub)
+            InProgram(Sub()
+                      Dim main = Program.Start("HGM8110V/L/CAN", "0", "TCP/IP")
+                      Assert.True(Connected(8152))
+                      main.读取配置RToolStripMenuItem.PerformClick()
+                      Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 20000))
+                      Assert.Equal(Common.Info(ParaSet.info_Text.提示) & ": " & Common.Info(ParaSet.info_Text.读取配置完成), Ui.Messages(0))
+                      Assert.Equal("HGM8152", Define.InitValue(0))
+                      Assert.Equal(231, CInt(Define.IndataConfig(90)))
+                      main.TreeView1.SelectedNode = FindNode(main.TreeView1.Nodes, "发电机设置", "发电机选项")
+                      Ui.Pump(200)
+                      Dim page = HGM8100N.My.MyProject.Forms.Frm_Gens
+                      Assert.Same(page, Define.fr)
+                      Assert.Equal("231V", page.Label21.Text)
+                  End Sub)
         End Using
     End Sub
 
@@ -140,26 +156,26 @@ Public Class ControllerTests
     Public Sub AValueChangedOnAPageIsWrittenToTheControllerWithTheOperatorsPassword()
         Using standIn As New StandIn("--model HGM8110V/L/CAN --version 52 --usb off")
             SeedGenerator()
-            Ui.Run(Sub()
-                       HGM8100N.My.MySettings.Default.Technician1 = "2468"
-                       Dim main = Program.Start("HGM8110V/L/CAN", "1", "TCP/IP")
-                       Assert.True(Connected(8110))
-                       main.读取配置RToolStripMenuItem.PerformClick()
-                       Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 20000))
-                       main.TreeView1.SelectedNode = FindNode(main.TreeView1.Nodes, "Gen Options", "Generator")
-                       Ui.Pump(200)
-                       Dim page = HGM8100N.My.MyProject.Forms.Frm_Gens
-                       Assert.Equal(231D, page.NumericUpDown1.Value)
-                       page.NumericUpDown1.Value = 240
-                       Assert.Equal(240, page.TrackBar2.Value)
-                       Ui.Messages.Clear()
-                       Using password = AnswerPassword("2468")
-                           main.写入配置WToolStripMenuItem.PerformClick()
-                           Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 20000))
-                       End Using
-                       Assert.Equal(1, Define.OperatePower)
-                       Assert.Equal(Common.Info(ParaSet.info_Text.提示) & ": " & Common.Info(ParaSet.info_Text.模块配置写入完成), Ui.Messages(0))
-                   End Sub)
+            InProgram(Sub()
+                      HGM8100N.My.MySettings.Default.Technician1 = "2468"
+                      Dim main = Program.Start("HGM8110V/L/CAN", "1", "TCP/IP")
+                      Assert.True(Connected(8110))
+                      main.读取配置RToolStripMenuItem.PerformClick()
+                      Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 20000))
+                      main.TreeView1.SelectedNode = FindNode(main.TreeView1.Nodes, "Gen Options", "Generator")
+                      Ui.Pump(200)
+                      Dim page = HGM8100N.My.MyProject.Forms.Frm_Gens
+                      Assert.Equal(231D, page.NumericUpDown1.Value)
+                      page.NumericUpDown1.Value = 240
+                      Assert.Equal(240, page.TrackBar2.Value)
+                      Ui.Messages.Clear()
+                      Using password = AnswerPassword("2468")
+                          main.写入配置WToolStripMenuItem.PerformClick()
+                          Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 20000))
+                      End Using
+                      Assert.Equal(1, Define.OperatePower)
+                      Assert.Equal(Common.Info(ParaSet.info_Text.提示) & ": " & Common.Info(ParaSet.info_Text.模块配置写入完成), Ui.Messages(0))
+                  End Sub)
             Assert.Equal(240, ReadRegister(1302))
             ' After the test's own seeding, only the changed value is written.
             SyncLock standIn.Log
@@ -183,16 +199,16 @@ Public Class ControllerTests
                 ' The stand-in's mono inherits this process's LD_PRELOAD (the pty shim).
                 Using standIn As New StandIn("--model HGM8120V/L/CAN --version 52 --usb off --serial " & link & "Ctl")
                     SeedGenerator()
-                    Ui.Run(Sub()
-                               Dim main = Program.Start("HGM8110V/L/CAN", "0", link & "App")
-                               Assert.True(Connected(8120))
-                               Assert.Equal(1, Define.ComStyle)
-                               main.读取配置RToolStripMenuItem.PerformClick()
-                               Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 30000))
-                               Assert.Equal(Common.Info(ParaSet.info_Text.提示) & ": " & Common.Info(ParaSet.info_Text.读取配置完成), Ui.Messages(0))
-                               Assert.Equal("HGM8120V/L/CAN", Define.InitValue(0))
-                               Assert.Equal(231, CInt(Define.IndataConfig(90)))
-                           End Sub)
+                    InProgram(Sub()
+                              Dim main = Program.Start("HGM8110V/L/CAN", "0", link & "App")
+                              Assert.True(Connected(8120))
+                              Assert.Equal(1, Define.ComStyle)
+                              main.读取配置RToolStripMenuItem.PerformClick()
+                              Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 30000))
+                              Assert.Equal(Common.Info(ParaSet.info_Text.提示) & ": " & Common.Info(ParaSet.info_Text.读取配置完成), Ui.Messages(0))
+                              Assert.Equal("HGM8120V/L/CAN", Define.InitValue(0))
+                              Assert.Equal(231, CInt(Define.IndataConfig(90)))
+                          End Sub)
                 End Using
             Finally
                 socat.Kill()
@@ -204,23 +220,28 @@ Public Class ControllerTests
 
     <Fact>
     Public Sub TheMonitoringPageShowsTheControllersLiveValuesAndMarksThemWhenItIsGone()
-        Dim page As HGM9560_Monitor = Nothing
-        Using standIn As New StandIn("--model HGM8156 --version 20 --usb off")
+        Dim standIn As New StandIn("--model HGM8156 --version 20 --usb off")
+        Dim running = True
+        Try
             ' The input voltage in tenths of a volt, RealTimeData(95): register JianKongAddr + 95.
             WriteRegister(39 + 95, 2301)
-            Ui.Run(Sub()
-                       Dim main = Program.Start("HGM8156", "1", "TCP/IP")
-                       Assert.True(Connected(8156))
-                       main.TreeView1.SelectedNode = FindNode(main.TreeView1.Nodes, "Module Monitoring")
-                       Ui.Pump(100)
-                       page = Assert.IsType(Of HGM9560_Monitor)(Define.fr)
-                       Assert.True(Ui.WaitFor(Function() page.Label10.Text = "230.1 V", 5000), page.Label10.Text)
-                       WriteRegister(39 + 95, 2205)
-                       Assert.True(Ui.WaitFor(Function() page.Label10.Text = "220.5 V", 5000), page.Label10.Text)
-                   End Sub)
-        End Using
-        ' The controller is gone: the page marks its values as unknown.
-        Ui.Run(Sub() Assert.True(Ui.WaitFor(Function() page.Label10.Text = "- - -", 10000), page.Label10.Text))
+            InProgram(Sub()
+                      Dim main = Program.Start("HGM8156", "1", "TCP/IP")
+                      Assert.True(Connected(8156))
+                      main.TreeView1.SelectedNode = FindNode(main.TreeView1.Nodes, "Module Monitoring")
+                      Ui.Pump(100)
+                      Dim page = Assert.IsType(Of HGM9560_Monitor)(Define.fr)
+                      Assert.True(Ui.WaitFor(Function() page.Label10.Text = "230.1 V", 5000), page.Label10.Text)
+                      WriteRegister(39 + 95, 2205)
+                      Assert.True(Ui.WaitFor(Function() page.Label10.Text = "220.5 V", 5000), page.Label10.Text)
+                      ' The controller goes away: the page marks its values as unknown.
+                      standIn.Dispose()
+                      running = False
+                      Assert.True(Ui.WaitFor(Function() page.Label10.Text = "- - -", 10000), page.Label10.Text)
+                  End Sub)
+        Finally
+            If running Then standIn.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
@@ -241,31 +262,40 @@ Public Class ControllerTests
             WriteRegister(21004, AscW("发"c))
             WriteRegister(21005, AscW("电"c))
             Try
-                Ui.Run(Sub()
-                           Dim main = Program.Start("HGM8151", "1", "USB")
-                           Assert.True(Connected(8151))
-                           Assert.True(Ui.WaitFor(Function() Not Define.ComCmd.ReadUcode, 10000))
-                           Assert.Equal("发电", Define.StrWord)
-                           main.系统工具TToolStripMenuItem.PerformClick()
-                           Dim tool = Assert.IsType(Of Frm_Translate)(Define.fr)
-                           ' The open dialog runs its own loop, where this timer picks the file.
-                           Dim pick As New Timer With {.Interval = 100}
-                           AddHandler pick.Tick, Sub()
-                                                     Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
-                                                     If dlg Is Nothing Then Return
-                                                     pick.Stop()
-                                                     dlg.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = translation
-                                                     dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                                                 End Sub
-                           pick.Start()
-                           tool.Button1.PerformClick()
-                           pick.Dispose()
-                           Assert.Equal("油压低", tool.DataGridView1.Item(2, 0).Value)
-                           tool.Button2.PerformClick()
-                           Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 30000))
-                           Assert.EndsWith(": " & Common.Info(ParaSet.info_Text.模块配置写入完成), Ui.Messages(0))
-                           Assert.Equal("油压低", Define.OtherStrWord)
-                       End Sub)
+                InProgram(Sub()
+                          Dim main = Program.Start("HGM8151", "1", "USB")
+                          Assert.True(Connected(8151))
+                          Assert.True(Ui.WaitFor(Function() Not Define.ComCmd.ReadUcode, 10000))
+                          Assert.Equal("发电", Define.StrWord)
+                          main.系统工具TToolStripMenuItem.PerformClick()
+                          Dim tool = Assert.IsType(Of Frm_Translate)(Define.fr)
+                          ' The open dialog runs its own loop, where this timer picks the file.
+                          Dim pick As New Timer With {.Interval = 100}
+                          Dim ticks = 0
+                          AddHandler pick.Tick, Sub()
+                                                    Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                                                    If dlg Is Nothing Then Return
+                                                    Dim name = dlg.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "")
+                                                    Dim open = dlg.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Open")
+                                                    ticks += 1
+                                                    If name Is Nothing OrElse open Is Nothing Then
+                                                        ' Not the dialog expected: it is closed so the test fails instead of waiting.
+                                                        If ticks > 50 Then dlg.Close()
+                                                        Return
+                                                    End If
+                                                    pick.Stop()
+                                                    name.Text = translation
+                                                    open.PerformClick()
+                                                End Sub
+                          pick.Start()
+                          tool.Button1.PerformClick()
+                          pick.Dispose()
+                          Assert.Equal("油压低", tool.DataGridView1.Item(2, 0).Value)
+                          tool.Button2.PerformClick()
+                          Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 30000))
+                          Assert.EndsWith(": " & Common.Info(ParaSet.info_Text.模块配置写入完成), Ui.Messages(0))
+                          Assert.Equal("油压低", Define.OtherStrWord)
+                      End Sub)
                 ' The glyphs follow the two standard ones, 24 bytes a character.
                 Dim expected = String.Concat("油压低".Select(Function(c) Mod_ComProtocol.GetZiku(AscW(c))))
                 Assert.Equal(expected, String.Concat(ReadGlyphBytes(Mod_ComProtocol.HGM9500_Chinese_Addr + 2 * 24, 3 * 24).Select(Function(b) b.ToString("X2"))))
@@ -300,29 +330,29 @@ Public Class ControllerTests
                         Threading.Thread.Sleep(100)
                     End Try
                 Loop
-                Ui.Run(Sub()
-                           HGM8100N.My.MySettings.Default.UpdateXmlUrl = "http://127.0.0.1:8100/HGM8100.xml"
-                           HGM8100N.My.MySettings.Default.UpdatePingAddress = "127.0.0.1"
-                           Dim main = Program.Start("HGM8110V/L/CAN", "1", "TCP/IP")
-                           HGM8100N.My.MyProject.Forms.Frm_UpDate = Nothing
-                           Dim answer As String = Nothing
-                           Dim upgrade As Boolean = True
-                           ' The dialog runs its own loop, where this timer reads its answer and closes it.
-                           Dim look As New Timer With {.Interval = 100}
-                           AddHandler look.Tick, Sub()
-                                                     Dim dlg = HGM8100N.My.MyProject.Forms.m_Frm_UpDate
-                                                     If dlg Is Nothing OrElse Not dlg.Visible Then Return
-                                                     look.Stop()
-                                                     answer = dlg.Label1.Text
-                                                     upgrade = dlg.Button1.Enabled
-                                                     dlg.Button2.PerformClick()
-                                                 End Sub
-                           look.Start()
-                           main.在线更新ToolStripMenuItem.PerformClick()
-                           look.Dispose()
-                           Assert.Equal("Current Version:V1.0.0.0" & vbCrLf & "Your test software is the latest version!", answer)
-                           Assert.False(upgrade)
-                       End Sub)
+                InProgram(Sub()
+                          HGM8100N.My.MySettings.Default.UpdateXmlUrl = "http://127.0.0.1:8100/HGM8100.xml"
+                          HGM8100N.My.MySettings.Default.UpdatePingAddress = "127.0.0.1"
+                          Dim main = Program.Start("HGM8110V/L/CAN", "1", "TCP/IP")
+                          HGM8100N.My.MyProject.Forms.Frm_UpDate = Nothing
+                          Dim answer As String = Nothing
+                          Dim upgrade As Boolean = True
+                          ' The dialog runs its own loop, where this timer reads its answer and closes it.
+                          Dim look As New Timer With {.Interval = 100}
+                          AddHandler look.Tick, Sub()
+                                                    Dim dlg = HGM8100N.My.MyProject.Forms.m_Frm_UpDate
+                                                    If dlg Is Nothing OrElse Not dlg.Visible Then Return
+                                                    look.Stop()
+                                                    answer = dlg.Label1.Text
+                                                    upgrade = dlg.Button1.Enabled
+                                                    dlg.Button2.PerformClick()
+                                                End Sub
+                          look.Start()
+                          main.在线更新ToolStripMenuItem.PerformClick()
+                          look.Dispose()
+                          Assert.Equal("Current Version:V1.0.0.0" & vbCrLf & "Your test software is the latest version!", answer)
+                          Assert.False(upgrade)
+                      End Sub)
             Finally
                 server.Kill()
             End Try
