@@ -322,41 +322,11 @@ Partial Public Class Frm_实时_8110ZDC
         Button12.Text = OffText
     End Sub
 
-    ' Output n (function code 26) is remote control output n: both its buttons send code 20 + n,
-    ' the even one clears RemoteContorlFlag first so the coil is written off.
+    ' Output n (function code 26) is remote control output n: its buttons 2n - 1 and 2n both send
+    ' code 20 + n, and the even one clears RemoteContorlFlag first so the coil is written off.
     Private Sub Multicontrols_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click
-        Dim bt As Button = CType(sender, Button)
-        Select Case bt.Name
-            Case "Button1"
-                ComCmd.RemoteControl = 21       '开始写指令
-            Case "Button2"
-                RemoteContorlFlag = 0
-                ComCmd.RemoteControl = 21       '开始写指令
-            Case "Button3"
-                ComCmd.RemoteControl = 22       '开始写指令
-            Case "Button4"
-                RemoteContorlFlag = 0
-                ComCmd.RemoteControl = 22       '开始写指令
-            Case "Button5"
-                ComCmd.RemoteControl = 23       '开始写指令
-            Case "Button6"
-                RemoteContorlFlag = 0
-                ComCmd.RemoteControl = 23       '开始写指令
-            Case "Button7"
-                ComCmd.RemoteControl = 24       '开始写指令
-            Case "Button8"
-                RemoteContorlFlag = 0
-                ComCmd.RemoteControl = 24       '开始写指令
-            Case "Button9"
-                ComCmd.RemoteControl = 25       '开始写指令
-            Case "Button10"
-                RemoteContorlFlag = 0
-                ComCmd.RemoteControl = 25       '开始写指令
-            Case "Button11"
-                ComCmd.RemoteControl = 26       '开始写指令
-            Case "Button12"
-                RemoteContorlFlag = 0
-                ComCmd.RemoteControl = 26       '开始写指令
-        End Select
+        Dim n As Integer = CInt(CType(sender, Button).Name.Substring("Button".Length))
+        If n Mod 2 = 0 Then RemoteContorlFlag = 0
+        ComCmd.RemoteControl = 20 + (n + 1) \ 2       '开始写指令
     End Sub
 End Class
