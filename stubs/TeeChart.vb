@@ -180,16 +180,11 @@ Namespace AxTeeChart
         End Sub
     End Class
 
+    ''' <summary>The same members as a press.</summary>
     Public Class ITChartEvents_OnMouseUpEvent
-        Public button As MouseButtons
-        Public shift As Keys
-        Public x As Integer
-        Public y As Integer
+        Inherits ITChartEvents_OnMouseDownEvent
         Public Sub New(ByVal button As MouseButtons, ByVal shift As Keys, ByVal x As Integer, ByVal y As Integer)
-            Me.button = button
-            Me.shift = shift
-            Me.x = x
-            Me.y = y
+            MyBase.New(button, shift, x, y)
         End Sub
     End Class
 End Namespace

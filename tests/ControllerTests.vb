@@ -16,22 +16,6 @@ Public Class ControllerTests
                End Sub)
     End Sub
 
-    ''' <summary>
-    ''' Runs the test's part on the UI thread and closes the program at its end. The UI thread
-    ''' runs Ui.Run's code from whatever loop is pumping, also from a WorkMain step's wait for a
-    ''' reply (ReadWriteData pumps messages): closing the program here, where no step is under way,
-    ''' keeps the next Ui.Run from landing inside a step that then waits for it to end.
-    ''' </summary>
-    Private Shared Sub InProgram(ByVal action As System.Action)
-        Ui.Run(Sub()
-                   Try
-                       action()
-                   Finally
-                       Program.Stop()
-                   End Try
-               End Sub)
-    End Sub
-
     ''' <summary>Writes one register of the stand-in with a Modbus TCP request of its own (function 6).</summary>
     Private Shared Sub WriteRegister(ByVal address As Integer, ByVal value As Integer)
         Modbus(6, address, value)
@@ -85,16 +69,6 @@ Public Class ControllerTests
         End Using
     End Function
 
-    ''' <summary>The tree node whose caption is one of the given texts, searched through all levels.</summary>
-    Private Shared Function FindNode(ByVal nodes As TreeNodeCollection, ParamArray texts() As String) As TreeNode
-        For Each n As TreeNode In nodes
-            If texts.Contains(n.Text) Then Return n
-            Dim found = FindNode(n.Nodes, texts)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>
     ''' Answers the program's password dialog (InPW) as an operator does: types the password into
     ''' its box and presses its OK button. The dialog runs its own loop, where this timer ticks.
@@ -131,7 +105,7 @@ Public Class ControllerTests
     Public Sub OverTcpTheProgramReadsTheModelAndTheConfigurationThatThePagesShow()
         Using standIn As New StandIn("--model HGM8152 --version 52 --usb off")
             SeedGenerator()
-            InProgram(Sub()
+            Program.RunAndStop(Sub()
                       Dim main = Program.Start("HGM8110V/L/CAN", "0", "TCP/IP")
                       Assert.True(Connected(8152))
                       main.读取配置RToolStripMenuItem.PerformClick()
@@ -139,7 +113,7 @@ Public Class ControllerTests
                       Assert.Equal(Common.Info(ParaSet.info_Text.提示) & ": " & Common.Info(ParaSet.info_Text.读取配置完成), Ui.Messages(0))
                       Assert.Equal("HGM8152", Define.InitValue(0))
                       Assert.Equal(231, CInt(Define.IndataConfig(90)))
-                      main.TreeView1.SelectedNode = FindNode(main.TreeView1.Nodes, "发电机设置", "发电机选项")
+                      Program.Open(main, "发电机设置", "发电机选项")
                       Ui.Pump(200)
                       Dim page = HGM8100N.My.MyProject.Forms.Frm_Gens
                       Assert.Same(page, Define.fr)
@@ -152,13 +126,13 @@ Public Class ControllerTests
     Public Sub AValueChangedOnAPageIsWrittenToTheControllerWithTheOperatorsPassword()
         Using standIn As New StandIn("--model HGM8110V/L/CAN --version 52 --usb off")
             SeedGenerator()
-            InProgram(Sub()
+            Program.RunAndStop(Sub()
                       HGM8100N.My.MySettings.Default.Technician1 = "2468"
                       Dim main = Program.Start("HGM8110V/L/CAN", "1", "TCP/IP")
                       Assert.True(Connected(8110))
                       main.读取配置RToolStripMenuItem.PerformClick()
                       Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 20000))
-                      main.TreeView1.SelectedNode = FindNode(main.TreeView1.Nodes, "Gen Options", "Generator")
+                      Program.Open(main, "Gen Options", "Generator")
                       Ui.Pump(200)
                       Dim page = HGM8100N.My.MyProject.Forms.Frm_Gens
                       Assert.Equal(231D, page.NumericUpDown1.Value)
@@ -195,7 +169,7 @@ Public Class ControllerTests
                 ' The stand-in's mono inherits this process's LD_PRELOAD (the pty shim).
                 Using standIn As New StandIn("--model HGM8120V/L/CAN --version 52 --usb off --serial " & link & "Ctl")
                     SeedGenerator()
-                    InProgram(Sub()
+                    Program.RunAndStop(Sub()
                               Dim main = Program.Start("HGM8110V/L/CAN", "0", link & "App")
                               Assert.True(Connected(8120))
                               Assert.Equal(1, Define.ComStyle)
@@ -221,10 +195,10 @@ Public Class ControllerTests
         Try
             ' The input voltage in tenths of a volt, RealTimeData(95): register JianKongAddr + 95.
             WriteRegister(39 + 95, 2301)
-            InProgram(Sub()
+            Program.RunAndStop(Sub()
                       Dim main = Program.Start("HGM8156", "1", "TCP/IP")
                       Assert.True(Connected(8156))
-                      main.TreeView1.SelectedNode = FindNode(main.TreeView1.Nodes, "Module Monitoring")
+                      Program.Open(main, "Module Monitoring")
                       Ui.Pump(100)
                       Dim page = Assert.IsType(Of HGM9560_Monitor)(Define.fr)
                       Assert.True(Ui.WaitFor(Function() page.Label10.Text = "230.1 V", 5000), page.Label10.Text)
@@ -258,7 +232,7 @@ Public Class ControllerTests
             WriteRegister(21004, AscW("发"c))
             WriteRegister(21005, AscW("电"c))
             Try
-                InProgram(Sub()
+                Program.RunAndStop(Sub()
                           Dim main = Program.Start("HGM8151", "1", "USB")
                           Assert.True(Connected(8151))
                           Assert.True(Ui.WaitFor(Function() Not Define.ComCmd.ReadUcode, 10000))
@@ -326,7 +300,7 @@ Public Class ControllerTests
                         Threading.Thread.Sleep(100)
                     End Try
                 Loop
-                InProgram(Sub()
+                Program.RunAndStop(Sub()
                           HGM8100N.My.MySettings.Default.UpdateXmlUrl = "http://127.0.0.1:8100/HGM8100.xml"
                           HGM8100N.My.MySettings.Default.UpdatePingAddress = "127.0.0.1"
                           Dim main = Program.Start("HGM8110V/L/CAN", "1", "TCP/IP")

@@ -28,21 +28,9 @@ Public Class FormTests
                End Sub)
     End Sub
 
-    Private Shared Function Find(ByVal nodes As TreeNodeCollection, ByVal caption As String) As TreeNode
-        For Each n As TreeNode In nodes
-            If n.Text = caption Then Return n
-            Dim below = Find(n.Nodes, caption)
-            If below IsNot Nothing Then Return below
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>Selects the tree node with this caption, as a click does, and returns the page it shows.</summary>
+    ''' <summary>Opens the page of this caption as Program.Open does, shown inside the main window.</summary>
     Private Shared Function Open(ByVal main As FrmMain, ByVal caption As String) As Form
-        Dim node = Find(main.TreeView1.Nodes, caption)
-        Assert.True(node IsNot Nothing, "no tree entry " & caption)
-        main.TreeView1.SelectedNode = node
-        Ui.Pump(100)
+        Program.Open(main, caption)
         Assert.True(Define.fr.Visible)
         Assert.Same(main, Define.fr.MdiParent)
         Return Define.fr

@@ -52,25 +52,10 @@ Public Class OutsidePartsTests
         Return marks.Select(Function(m) New Point(CInt(m.Average(Function(p) p.X)), CInt(m.Average(Function(p) p.Y)))).OrderBy(Function(p) p.X).ToList()
     End Function
 
-    ''' <summary>
-    ''' Runs a test's steps on the UI thread and closes the program within the same call. Between two
-    ''' calls the worker runs on its own and may be waiting for a reply in DoEvents; a call arriving
-    ''' then would run inside that wait, with the worker held under it until the call ends.
-    ''' </summary>
-    Private Shared Sub RunLinked(ByVal steps As System.Action)
-        Ui.Run(Sub()
-                   Try
-                       steps()
-                   Finally
-                       Program.Stop()
-                   End Try
-               End Sub)
-    End Sub
-
     <Fact>
     Public Sub TheWorkerReadsTheControllersModelOverModbusTcp()
         Using standIn As New StandIn("--model HGM8151 --version 61")
-            RunLinked(Sub()
+            Program.RunAndStop(Sub()
                           Program.Start("HGM8151", "0", "TCP/IP")
                           ' Step 2 reads 294 words from JianKongAddr in three requests; the model code
                           ' and version lie in the second.
@@ -84,7 +69,7 @@ Public Class OutsidePartsTests
 
     <Fact>
     Public Sub TheWorkerReadsTheControllersModelOverUsbOnceTheControllerIsThere()
-        RunLinked(Sub()
+        Program.RunAndStop(Sub()
                       Program.Start("HGM8152", "0", "USB")
                       ' Nothing answers on the USB link yet: every report fails and is tried anew.
                       Ui.Pump(500)
@@ -102,7 +87,7 @@ Public Class OutsidePartsTests
     <Fact>
     Public Sub AnAddressTypedIntoTheAddressBoxRebuildsTheTcpLink()
         Using standIn As New StandIn("--model HGM8151")
-            RunLinked(Sub()
+            Program.RunAndStop(Sub()
                           Dim main = Program.Start("HGM8151", "0", "TCP/IP")
                           Assert.True(Ui.WaitFor(Function() RealTimeData(JianKongVerAddr) = 8151, 10000))
                           Dim old = TCPClient
@@ -122,7 +107,7 @@ Public Class OutsidePartsTests
 
     <Fact>
     Public Sub ARefusedConnectLeavesTheLinkDownUntilTheControllerAnswers()
-        RunLinked(Sub()
+        Program.RunAndStop(Sub()
                       Program.Start("HGM8151", "0", "TCP/IP")
                       ' Nothing listens on port 502 yet: each connect is refused and ends.
                       Assert.True(Ui.WaitFor(Function() TCPClient IsNot Nothing AndAlso Not TCPClient.AsynConnecting, 5000))

@@ -47,22 +47,6 @@ Public Class PageTests
         typist.Start()
     End Sub
 
-    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
-        Dim list As New List(Of TreeNode)
-        For Each n As TreeNode In nodes
-            list.Add(n)
-            list.AddRange(AllNodes(n.Nodes))
-        Next
-        Return list
-    End Function
-
-    ''' <summary>Selects the first node with the caption, as a click does, and returns the page.</summary>
-    Private Shared Function Open(ByVal main As FrmMain, ByVal caption As String) As Form
-        main.TreeView1.SelectedNode = AllNodes(main.TreeView1.Nodes).First(Function(n) n.Text = caption)
-        Ui.Pump(50)
-        Return Define.fr
-    End Function
-
     <Theory>
     <InlineData("HGM8110V/L/CAN", "0")>
     <InlineData("HGM8151", "1")>
@@ -76,7 +60,7 @@ Public Class PageTests
         Dim wrong As New List(Of String)
         Ui.Run(Sub()
                    Dim main = Program.Start(model, language)
-                   For Each node In AllNodes(main.TreeView1.Nodes)
+                   For Each node In Program.AllNodes(main.TreeView1.Nodes)
                        Try
                            main.TreeView1.SelectedNode = node
                            Ui.Pump(20)
@@ -103,7 +87,7 @@ Public Class PageTests
                        HGM8100N.My.MySettings.Default.Technician1 = "2468"
                        Dim main = Program.Start("HGM8151", "1")
                        StartTypist()
-                       Dim page = Assert.IsType(Of Frm_Event_More)(Open(main, "Event Log and Module Info"))
+                       Dim page = Assert.IsType(Of Frm_Event_More)(Program.Open(main, "Event Log and Module Info"))
 
                        page.Button1.PerformClick()
                        Assert.True(Ui.WaitFor(Function() Not Define.ComCmd.ReadEventLog AndAlso page.DataGridView1.Rows.Count = 3, 20000))
@@ -137,7 +121,7 @@ Public Class PageTests
                        HGM8100N.My.MySettings.Default.Technician1 = "2468"
                        Dim main = Program.Start("HGM8156", "0")
                        StartTypist()
-                       Dim page = Assert.IsType(Of Frm_Event_More9560)(Open(main, "历史记录及模块信息"))
+                       Dim page = Assert.IsType(Of Frm_Event_More9560)(Program.Open(main, "历史记录及模块信息"))
                        page.Button1.PerformClick()
                        Assert.True(Ui.WaitFor(Function() Not Define.ComCmd.ReadEventLog AndAlso page.DataGridView1.Rows.Count = 2, 20000))
 
@@ -167,7 +151,7 @@ Public Class PageTests
                        Define.IndataConfig(2579 + i) = 10 + 20 * i
                        Define.IndataConfig(2587 + i) = 150 - 15 * i
                    Next
-                   Dim page = Open(main, "AIN8 Sensor 3")
+                   Dim page = Program.Open(main, "AIN8 Sensor 3")
                    Assert.IsType(pageType, page)
                    Assert.Equal("Expansion AIN8 AIN8 Sensor 3", page.Text)
 

@@ -42,4 +42,42 @@ Public Module Program
         If Define.COM.IsOpen Then Define.COM.Close()
         If Define.TCPClient IsNot Nothing Then Define.TCPClient.DisConnect() : Define.TCPClient = Nothing
     End Sub
+
+    ''' <summary>
+    ''' Runs a test's steps on the UI thread and closes the program at their end, within the same
+    ''' call. The UI thread runs Ui.Run's code from whatever loop is pumping, also from a WorkMain
+    ''' step's wait for a reply; a later call would land inside such a step and hold it until the
+    ''' call ends.
+    ''' </summary>
+    Public Sub RunAndStop(ByVal steps As System.Action)
+        Ui.Run(Sub()
+                   Try
+                       steps()
+                   Finally
+                       [Stop]()
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The nodes of a tree, each followed by those below it.</summary>
+    Public Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
+        Dim list As New List(Of TreeNode)
+        For Each n As TreeNode In nodes
+            list.Add(n)
+            list.AddRange(AllNodes(n.Nodes))
+        Next
+        Return list
+    End Function
+
+    ''' <summary>
+    ''' Selects, as a click does, the first tree node whose caption is one of the given ones, and
+    ''' returns the page it shows.
+    ''' </summary>
+    Public Function Open(ByVal main As FrmMain, ByVal ParamArray captions() As String) As Form
+        Dim node = AllNodes(main.TreeView1.Nodes).FirstOrDefault(Function(n) captions.Contains(n.Text))
+        Assert.True(node IsNot Nothing, "no tree entry " & String.Join(" / ", captions))
+        main.TreeView1.SelectedNode = node
+        Ui.Pump(100)
+        Return Define.fr
+    End Function
 End Module
