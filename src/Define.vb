@@ -177,6 +177,13 @@ Module Define
     ''' </summary>
     Public Const PY_SUM As Integer = 3447
     Public ReadWriteFlag As Boolean
+    ''' <summary>
+    ''' Set by the program just before it toggles the open page's Enabled to have it reload or
+    ''' save its values. A page's EnabledChanged handler acts only while it is set and clears it,
+    ''' so it acts once a toggle and not for a message box it shows meanwhile: Mono's modal
+    ''' boxes (MsgBox, ShowDialog) set Enabled on every open form, the page included.
+    ''' </summary>
+    Public PageSyncFlag As Boolean
     Public CRCL As Byte
     Public CRCH As Byte
     Public InData() As UInt16

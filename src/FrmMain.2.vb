@@ -29,6 +29,10 @@ Partial Public Class FrmMain
                     TreeView1.Nodes(1).Collapse()
                     TreeView1.Nodes(2).Expand()
             End Select
+            ' The stored selection the tree builders read: 数据校准 (child 1 of top-level node 2)
+            ' stays in a rebuild only while it is selected.
+            PNodeIndex = If(e.Node.Level = 1, position, -1)
+            ChildIndex = e.Node.Index
             TreeViewEvents(e.Node, e)
         End Try
     End Sub

@@ -27,6 +27,20 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' A key pressed while 模块校准 or one of its entries is selected stores the selection the
+    ''' tree builders add 数据校准 for (child 1 of top-level node 2) and rebuilds the tree.
+    ''' </summary>
+    Private Sub FrmMain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        Dim node As TreeNode = TreeView1.SelectedNode
+        If node IsNot Nothing AndAlso node.Level = 1 Then node = node.Parent
+        If node Is Nothing OrElse node.Level <> 0 OrElse node.Index <> 2 Then Exit Sub
+        PNodeIndex = 2
+        ChildIndex = 1
+        TreeLanguage()
+        TreeView1.Nodes(2).Expand()
+    End Sub
+
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         TmrMain.Enabled = False
         SaveConfig()

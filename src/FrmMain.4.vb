@@ -32,8 +32,10 @@ Partial Public Class FrmMain
                 FileHandle = FreeFile()
                 FileOpen(FileHandle, FileName, OpenMode.Output)
                 ReadWriteFlag = False
+                PageSyncFlag = True
                 fr.Enabled = False
                 fr.Enabled = True
+                PageSyncFlag = False
                 ' Print adds no line break of its own, so every entry appends ControlChars.NewLine
                 ' to stay on its own line. The version line is always the first line of the file.
                 Print(FileHandle, "File version" & "=" & "Ver" & Application.ProductVersion & ControlChars.NewLine)

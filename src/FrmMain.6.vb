@@ -24,8 +24,10 @@ Partial Public Class FrmMain
             ' OpenMode.Output truncates, so each run replaces the previous temporary file.
             FileOpen(fa, Application.StartupPath & "\PrintConfigHGM7XXXTemp.hgm", OpenMode.Output)
             ReadWriteFlag = False
+            PageSyncFlag = True
             fr.Enabled = False
             fr.Enabled = True
+            PageSyncFlag = False
             ' InitValue(1) selects the output language: 0 is Simplified Chinese, 2 is Traditional
             ' Chinese, and any other number is English. CDbl throws on non-numeric text, which
             ' lands in the error handler below. The same test later picks the file encoding, so

@@ -1,6 +1,7 @@
 Public Class Frm_AIN24_2_Basic
     Dim chks() As CheckBox
     Private Sub Frm_AIN24_2_Basic_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If PageSyncFlag = False Then Exit Sub Else PageSyncFlag = False
         ' ReadWriteFlag sets the direction. When true, the controls are refreshed from the shared
         ' registers; when false, edits are pushed back to them.
         If ReadWriteFlag = True Then

@@ -11,6 +11,7 @@ Public Class Frm_GSM
     ''' reloaded from IndataConfig; otherwise the controls are written back into it.
     ''' </summary>
     Private Sub Frm_GSM_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If PageSyncFlag = False Then Exit Sub Else PageSyncFlag = False
         If ReadWriteFlag = True Then
             Call init()
         Else

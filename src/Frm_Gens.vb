@@ -37,10 +37,11 @@ Partial Public Class Frm_Gens
     Friend WithEvents Label76 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' This runs on both enabling and disabling. ReadWriteFlag decides whether the controls are
-    ''' reloaded from stored values or written out.
+    ''' This acts once for each toggle of the program (PageSyncFlag). ReadWriteFlag decides whether
+    ''' the controls are reloaded from stored values or written out.
     ''' </summary>
     Private Sub Frm_Gens_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If PageSyncFlag = False Then Exit Sub Else PageSyncFlag = False
         If ReadWriteFlag = True Then
             ReadValue()
         Else

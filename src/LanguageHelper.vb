@@ -28,6 +28,8 @@ Public Class LanguageHelper
     End Function
     Private Shared Sub ApplyResouce(ByVal control As Control, ByVal res As ComponentResourceManager)
         For Each ctr As Control In control.Controls
+            ' The MDI pages inside FrmMain's MdiClient take their own resources (changeLanguage).
+            If TypeOf ctr Is MdiClient Then Continue For
             ' Child controls are matched by Name, so a control added at run time without a
             ' matching resource name gets nothing.
             res.ApplyResources(ctr, ctr.Name)

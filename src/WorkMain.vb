@@ -619,6 +619,7 @@ Module WorkMain
                         FrmMain.ToolStripProgressBar1.Value = 0
                         InData.CopyTo(IndataConfig, 0)
                         ReadWriteFlag = True
+                        PageSyncFlag = True
                         fr.Enabled = False
                         ' ReadWriteOneOnly is True only while fr is hidden and shown again.
                         ' ReadWriteFlag = True marks the data as just read.
@@ -626,6 +627,7 @@ Module WorkMain
                         fr.Visible = False
                         fr.Visible = True
                         fr.Enabled = True
+                        PageSyncFlag = False
                         ReadWriteOneOnly = False
                         ' InitValue(1) = 1.0 selects the English text, and any other value selects
                         ' the Chinese text.
@@ -652,10 +654,7 @@ Module WorkMain
 
                     ' Permission differs by operation. Configuration writes allow levels 1, 2, 4
                     ' and 5 and prompt at 0 or 3. Clearing events allows 1 to 5. Calibration
-                    ' writes allow 1, 3, 4 and 5 and prompt at 0 or 2. Mono's ShowDialog disables
-                    ' the main window, which raises the page's EnabledChanged: with the flag cleared
-                    ' first the page keeps the operator's edits instead of reloading the values read.
-                    ReadWriteFlag = False
+                    ' writes allow 1, 3, 4 and 5 and prompt at 0 or 2.
                     If OperatePower = 0 Or OperatePower = 3 Then
                         InPW.ShowDialog()
                     End If
@@ -672,8 +671,10 @@ Module WorkMain
                             Exit Sub
                         End If
                         ReadWriteFlag = False
+                        PageSyncFlag = True
                         fr.Enabled = False
                         fr.Enabled = True
+                        PageSyncFlag = False
                         Config_string_Conversion_A()
                         If PD_ZK_NewMethod() = True Then
                             WriteZiKuFlag = False

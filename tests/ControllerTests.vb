@@ -123,6 +123,52 @@ Public Class ControllerTests
     End Sub
 
     <Fact>
+    Public Sub AReadWhoseValuesAPageCannotShowReportsItOnceAndTheProgramStaysUsable()
+        ' The stand-in's memory is all zero: the options page's bars take no 0 and its read fails.
+        Using standIn As New StandIn("--model HGM8152 --version 52 --usb off")
+            Program.RunAndStop(Sub()
+                      Dim main = Program.Start("HGM8152", "0", "TCP/IP")
+                      Assert.True(Connected(8152))
+                      Program.Open(main, "发电机设置")
+                      main.读取配置RToolStripMenuItem.PerformClick()
+                      Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.EndsWith(Common.Info(ParaSet.info_Text.读取配置完成))), 20000))
+                      Ui.Pump(1500)
+                      Assert.Equal(1, Ui.Messages.Where(Function(m) m.Contains(Common.Info(ParaSet.info_Text.读取配置数据错误))).Count())
+                      Assert.True(main.Visible)
+                  End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A key pressed on 模块校准 adds 数据校准 under it; on a DC model that page shows the
+    ''' controller's live values, and a new coefficient is written to the controller once the
+    ''' operator gives a password that allows calibration.
+    ''' </summary>
+    <Fact>
+    Public Sub AKeyOnTheCalibrationEntryReachesDataCalibrationWhichWritesACoefficient()
+        Using standIn As New StandIn("--model HGM8110DC --version 52 --usb off")
+            WriteRegister(39 + 31, 220)
+            WriteRegister(Mod_ComProtocol.CompanyJZAddr + 10, 1000)
+            Program.RunAndStop(Sub()
+                      HGM8100N.My.MySettings.Default.Technician1 = "2468"
+                      Dim main = Program.Start("HGM8110DC", "0", "TCP/IP")
+                      Assert.True(Connected(8111))
+                      Program.Open(main, "模块校准")
+                      Assert.DoesNotContain("数据校准", Program.AllNodes(main.TreeView1.Nodes).Select(Function(n) n.Text))
+                      main.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New KeyPressEventArgs("c"c)})
+                      Dim cal = Assert.IsType(Of Frm_Calibrate_VoltCurrent_DC)(Program.Open(main, "数据校准"))
+                      Assert.True(Ui.WaitFor(Function() cal.Label11.Text = "220", 10000))
+                      cal.NumericUpDown6.Value = 230
+                      Using password = AnswerPassword("2468")
+                          cal.Button6.PerformClick()
+                          Assert.True(Ui.WaitFor(Function() Define.ComCmd.WriteJZData = 0 AndAlso Define.OperatePower = 1, 10000))
+                      End Using
+                  End Sub)
+            Assert.Equal(1045, ReadRegister(Mod_ComProtocol.CompanyJZAddr + 10))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AValueChangedOnAPageIsWrittenToTheControllerWithTheOperatorsPassword()
         Using standIn As New StandIn("--model HGM8110V/L/CAN --version 52 --usb off")
             SeedGenerator()
