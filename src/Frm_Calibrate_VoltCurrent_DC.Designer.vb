@@ -23,6 +23,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Calibrate_VoltCurrent_DC))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
@@ -186,14 +187,14 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(730, 150)
         Me.GroupBox1.TabIndex = 0
-        Me.GroupBox1.Text = "发电机电压"
+        resources.ApplyResources(Me.GroupBox1, "GroupBox1")
         '
         'Label10
         '
         Me.Label10.Location = New System.Drawing.Point(10, 25)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(110, 20)
-        Me.Label10.Text = "U1 (V)"
+        resources.ApplyResources(Me.Label10, "Label10")
         '
         'Label11
         '
@@ -217,7 +218,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(75, 25)
         Me.Button6.TabIndex = 2
-        Me.Button6.Text = "校准"
+        resources.ApplyResources(Me.Button6, "Button6")
         Me.Button6.UseVisualStyleBackColor = True
         '
         'Label8
@@ -225,7 +226,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label8.Location = New System.Drawing.Point(10, 55)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(110, 20)
-        Me.Label8.Text = "U2 (V)"
+        resources.ApplyResources(Me.Label8, "Label8")
         '
         'Label9
         '
@@ -249,7 +250,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(75, 25)
         Me.Button5.TabIndex = 4
-        Me.Button5.Text = "校准"
+        resources.ApplyResources(Me.Button5, "Button5")
         Me.Button5.UseVisualStyleBackColor = True
         '
         'Label6
@@ -257,7 +258,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label6.Location = New System.Drawing.Point(10, 85)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(110, 20)
-        Me.Label6.Text = "U3 (V)"
+        resources.ApplyResources(Me.Label6, "Label6")
         '
         'Label7
         '
@@ -281,7 +282,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(75, 25)
         Me.Button4.TabIndex = 6
-        Me.Button4.Text = "校准"
+        resources.ApplyResources(Me.Button4, "Button4")
         Me.Button4.UseVisualStyleBackColor = True
         '
         'Label40
@@ -289,7 +290,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label40.Location = New System.Drawing.Point(370, 25)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(110, 20)
-        Me.Label40.Text = "U12 (V)"
+        resources.ApplyResources(Me.Label40, "Label40")
         '
         'Label41
         '
@@ -313,7 +314,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button46.Name = "Button46"
         Me.Button46.Size = New System.Drawing.Size(75, 25)
         Me.Button46.TabIndex = 8
-        Me.Button46.Text = "校准"
+        resources.ApplyResources(Me.Button46, "Button46")
         Me.Button46.UseVisualStyleBackColor = True
         '
         'Label42
@@ -321,7 +322,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label42.Location = New System.Drawing.Point(370, 55)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(110, 20)
-        Me.Label42.Text = "U23 (V)"
+        resources.ApplyResources(Me.Label42, "Label42")
         '
         'Label43
         '
@@ -345,7 +346,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button47.Name = "Button47"
         Me.Button47.Size = New System.Drawing.Size(75, 25)
         Me.Button47.TabIndex = 10
-        Me.Button47.Text = "校准"
+        resources.ApplyResources(Me.Button47, "Button47")
         Me.Button47.UseVisualStyleBackColor = True
         '
         'Label49
@@ -353,7 +354,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label49.Location = New System.Drawing.Point(370, 85)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(110, 20)
-        Me.Label49.Text = "U31 (V)"
+        resources.ApplyResources(Me.Label49, "Label49")
         '
         'Label50
         '
@@ -377,7 +378,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button48.Name = "Button48"
         Me.Button48.Size = New System.Drawing.Size(75, 25)
         Me.Button48.TabIndex = 12
-        Me.Button48.Text = "校准"
+        resources.ApplyResources(Me.Button48, "Button48")
         Me.Button48.UseVisualStyleBackColor = True
         '
         'Button21
@@ -386,7 +387,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(85, 25)
         Me.Button21.TabIndex = 13
-        Me.Button21.Text = "全部校准"
+        resources.ApplyResources(Me.Button21, "Button21")
         Me.Button21.UseVisualStyleBackColor = True
         '
         'Button29
@@ -395,7 +396,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button29.Name = "Button29"
         Me.Button29.Size = New System.Drawing.Size(85, 25)
         Me.Button29.TabIndex = 14
-        Me.Button29.Text = "恢复默认"
+        resources.ApplyResources(Me.Button29, "Button29")
         Me.Button29.UseVisualStyleBackColor = True
         '
         'GroupBox2
@@ -422,14 +423,14 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(730, 120)
         Me.GroupBox2.TabIndex = 15
-        Me.GroupBox2.Text = "负载电流"
+        resources.ApplyResources(Me.GroupBox2, "GroupBox2")
         '
         'Label16
         '
         Me.Label16.Location = New System.Drawing.Point(10, 25)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(110, 20)
-        Me.Label16.Text = "I1 (A)"
+        resources.ApplyResources(Me.Label16, "Label16")
         '
         'Label17
         '
@@ -455,7 +456,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(75, 25)
         Me.Button9.TabIndex = 17
-        Me.Button9.Text = "校准"
+        resources.ApplyResources(Me.Button9, "Button9")
         Me.Button9.UseVisualStyleBackColor = True
         '
         'Label14
@@ -463,7 +464,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label14.Location = New System.Drawing.Point(10, 55)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(110, 20)
-        Me.Label14.Text = "I2 (A)"
+        resources.ApplyResources(Me.Label14, "Label14")
         '
         'Label15
         '
@@ -489,7 +490,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(75, 25)
         Me.Button8.TabIndex = 19
-        Me.Button8.Text = "校准"
+        resources.ApplyResources(Me.Button8, "Button8")
         Me.Button8.UseVisualStyleBackColor = True
         '
         'Label12
@@ -497,7 +498,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label12.Location = New System.Drawing.Point(370, 25)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(110, 20)
-        Me.Label12.Text = "I3 (A)"
+        resources.ApplyResources(Me.Label12, "Label12")
         '
         'Label13
         '
@@ -523,7 +524,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(75, 25)
         Me.Button7.TabIndex = 21
-        Me.Button7.Text = "校准"
+        resources.ApplyResources(Me.Button7, "Button7")
         Me.Button7.UseVisualStyleBackColor = True
         '
         'Label62
@@ -531,7 +532,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label62.Location = New System.Drawing.Point(370, 55)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(110, 20)
-        Me.Label62.Text = "IN (A)"
+        resources.ApplyResources(Me.Label62, "Label62")
         '
         'Label63
         '
@@ -557,7 +558,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button43.Name = "Button43"
         Me.Button43.Size = New System.Drawing.Size(75, 25)
         Me.Button43.TabIndex = 23
-        Me.Button43.Text = "校准"
+        resources.ApplyResources(Me.Button43, "Button43")
         Me.Button43.UseVisualStyleBackColor = True
         '
         'Button22
@@ -566,7 +567,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(85, 25)
         Me.Button22.TabIndex = 24
-        Me.Button22.Text = "全部校准"
+        resources.ApplyResources(Me.Button22, "Button22")
         Me.Button22.UseVisualStyleBackColor = True
         '
         'Button30
@@ -575,7 +576,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button30.Name = "Button30"
         Me.Button30.Size = New System.Drawing.Size(85, 25)
         Me.Button30.TabIndex = 25
-        Me.Button30.Text = "恢复默认"
+        resources.ApplyResources(Me.Button30, "Button30")
         Me.Button30.UseVisualStyleBackColor = True
         '
         'GroupBox3
@@ -609,14 +610,14 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(730, 172)
         Me.GroupBox3.TabIndex = 26
-        Me.GroupBox3.Text = "传感器"
+        resources.ApplyResources(Me.GroupBox3, "GroupBox3")
         '
         'Label46
         '
         Me.Label46.Location = New System.Drawing.Point(10, 25)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(110, 20)
-        Me.Label46.Text = "温度传感器"
+        resources.ApplyResources(Me.Label46, "Label46")
         '
         'Label47
         '
@@ -642,7 +643,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button26.Name = "Button26"
         Me.Button26.Size = New System.Drawing.Size(75, 25)
         Me.Button26.TabIndex = 28
-        Me.Button26.Text = "校准"
+        resources.ApplyResources(Me.Button26, "Button26")
         Me.Button26.UseVisualStyleBackColor = True
         '
         'Label20
@@ -650,7 +651,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label20.Location = New System.Drawing.Point(10, 55)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(110, 20)
-        Me.Label20.Text = "压力传感器"
+        resources.ApplyResources(Me.Label20, "Label20")
         '
         'Label21
         '
@@ -676,7 +677,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(75, 25)
         Me.Button11.TabIndex = 30
-        Me.Button11.Text = "校准"
+        resources.ApplyResources(Me.Button11, "Button11")
         Me.Button11.UseVisualStyleBackColor = True
         '
         'Label18
@@ -684,7 +685,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label18.Location = New System.Drawing.Point(10, 85)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(110, 20)
-        Me.Label18.Text = "液位传感器"
+        resources.ApplyResources(Me.Label18, "Label18")
         '
         'Label19
         '
@@ -710,7 +711,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(75, 25)
         Me.Button10.TabIndex = 32
-        Me.Button10.Text = "校准"
+        resources.ApplyResources(Me.Button10, "Button10")
         Me.Button10.UseVisualStyleBackColor = True
         '
         'Label64
@@ -718,7 +719,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label64.Location = New System.Drawing.Point(370, 25)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(110, 20)
-        Me.Label64.Text = "可编程传感器1"
+        resources.ApplyResources(Me.Label64, "Label64")
         Me.Label64.Visible = False
         '
         'Label65
@@ -747,7 +748,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button44.Name = "Button44"
         Me.Button44.Size = New System.Drawing.Size(75, 25)
         Me.Button44.TabIndex = 34
-        Me.Button44.Text = "校准"
+        resources.ApplyResources(Me.Button44, "Button44")
         Me.Button44.UseVisualStyleBackColor = True
         Me.Button44.Visible = False
         '
@@ -766,7 +767,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label67.Location = New System.Drawing.Point(370, 80)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(110, 20)
-        Me.Label67.Text = "可编程传感器2"
+        resources.ApplyResources(Me.Label67, "Label67")
         Me.Label67.Visible = False
         '
         'Label68
@@ -795,7 +796,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button45.Name = "Button45"
         Me.Button45.Size = New System.Drawing.Size(75, 25)
         Me.Button45.TabIndex = 37
-        Me.Button45.Text = "校准"
+        resources.ApplyResources(Me.Button45, "Button45")
         Me.Button45.UseVisualStyleBackColor = True
         Me.Button45.Visible = False
         '
@@ -815,7 +816,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(75, 20)
         Me.RadioButton1.TabIndex = 39
-        Me.RadioButton1.Text = "电阻型"
+        resources.ApplyResources(Me.RadioButton1, "RadioButton1")
         Me.RadioButton1.UseVisualStyleBackColor = True
         '
         'RadioButton2
@@ -824,7 +825,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(75, 20)
         Me.RadioButton2.TabIndex = 40
-        Me.RadioButton2.Text = "电流型"
+        resources.ApplyResources(Me.RadioButton2, "RadioButton2")
         Me.RadioButton2.UseVisualStyleBackColor = True
         '
         'RadioButton3
@@ -833,7 +834,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(75, 20)
         Me.RadioButton3.TabIndex = 41
-        Me.RadioButton3.Text = "电压型"
+        resources.ApplyResources(Me.RadioButton3, "RadioButton3")
         Me.RadioButton3.UseVisualStyleBackColor = True
         '
         'RadioButton4
@@ -842,7 +843,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(75, 20)
         Me.RadioButton4.TabIndex = 42
-        Me.RadioButton4.Text = "电阻型"
+        resources.ApplyResources(Me.RadioButton4, "RadioButton4")
         Me.RadioButton4.UseVisualStyleBackColor = True
         '
         'RadioButton5
@@ -851,7 +852,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(75, 20)
         Me.RadioButton5.TabIndex = 43
-        Me.RadioButton5.Text = "电流型"
+        resources.ApplyResources(Me.RadioButton5, "RadioButton5")
         Me.RadioButton5.UseVisualStyleBackColor = True
         '
         'RadioButton6
@@ -860,7 +861,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(75, 20)
         Me.RadioButton6.TabIndex = 44
-        Me.RadioButton6.Text = "电压型"
+        resources.ApplyResources(Me.RadioButton6, "RadioButton6")
         Me.RadioButton6.UseVisualStyleBackColor = True
         '
         'Button49
@@ -869,7 +870,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button49.Name = "Button49"
         Me.Button49.Size = New System.Drawing.Size(100, 25)
         Me.Button49.TabIndex = 45
-        Me.Button49.Text = "公共端校准"
+        resources.ApplyResources(Me.Button49, "Button49")
         Me.Button49.UseVisualStyleBackColor = True
         '
         'Button27
@@ -878,7 +879,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New System.Drawing.Size(85, 25)
         Me.Button27.TabIndex = 46
-        Me.Button27.Text = "全部校准"
+        resources.ApplyResources(Me.Button27, "Button27")
         Me.Button27.UseVisualStyleBackColor = True
         '
         'Button33
@@ -887,7 +888,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button33.Name = "Button33"
         Me.Button33.Size = New System.Drawing.Size(85, 25)
         Me.Button33.TabIndex = 47
-        Me.Button33.Text = "恢复默认"
+        resources.ApplyResources(Me.Button33, "Button33")
         Me.Button33.UseVisualStyleBackColor = True
         '
         'GroupBox4
@@ -906,14 +907,14 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(360, 125)
         Me.GroupBox4.TabIndex = 48
-        Me.GroupBox4.Text = "电池电压"
+        resources.ApplyResources(Me.GroupBox4, "GroupBox4")
         '
         'Label28
         '
         Me.Label28.Location = New System.Drawing.Point(5, 25)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(110, 20)
-        Me.Label28.Text = "电池电压 (V)"
+        resources.ApplyResources(Me.Label28, "Label28")
         '
         'Label29
         '
@@ -939,7 +940,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(75, 25)
         Me.Button15.TabIndex = 50
-        Me.Button15.Text = "校准"
+        resources.ApplyResources(Me.Button15, "Button15")
         Me.Button15.UseVisualStyleBackColor = True
         '
         'Label36
@@ -947,7 +948,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label36.Location = New System.Drawing.Point(5, 55)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(110, 20)
-        Me.Label36.Text = "D+电压 (V)"
+        resources.ApplyResources(Me.Label36, "Label36")
         '
         'Label37
         '
@@ -973,7 +974,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(75, 25)
         Me.Button19.TabIndex = 52
-        Me.Button19.Text = "校准"
+        resources.ApplyResources(Me.Button19, "Button19")
         Me.Button19.UseVisualStyleBackColor = True
         '
         'Button24
@@ -982,7 +983,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button24.Name = "Button24"
         Me.Button24.Size = New System.Drawing.Size(85, 25)
         Me.Button24.TabIndex = 53
-        Me.Button24.Text = "全部校准"
+        resources.ApplyResources(Me.Button24, "Button24")
         Me.Button24.UseVisualStyleBackColor = True
         '
         'Button32
@@ -991,7 +992,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button32.Name = "Button32"
         Me.Button32.Size = New System.Drawing.Size(85, 25)
         Me.Button32.TabIndex = 54
-        Me.Button32.Text = "恢复默认"
+        resources.ApplyResources(Me.Button32, "Button32")
         Me.Button32.UseVisualStyleBackColor = True
         '
         'GroupBox5
@@ -1012,14 +1013,14 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(360, 125)
         Me.GroupBox5.TabIndex = 55
-        Me.GroupBox5.Text = "直流电压/电流"
+        resources.ApplyResources(Me.GroupBox5, "GroupBox5")
         '
         'Label2
         '
         Me.Label2.Location = New System.Drawing.Point(5, 25)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(110, 20)
-        Me.Label2.Text = "直流电压 (V)"
+        resources.ApplyResources(Me.Label2, "Label2")
         '
         'Label3
         '
@@ -1045,7 +1046,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(75, 25)
         Me.Button2.TabIndex = 57
-        Me.Button2.Text = "校准"
+        resources.ApplyResources(Me.Button2, "Button2")
         Me.Button2.UseVisualStyleBackColor = True
         '
         'Label4
@@ -1053,7 +1054,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Label4.Location = New System.Drawing.Point(5, 55)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(110, 20)
-        Me.Label4.Text = "直流电流 (A)"
+        resources.ApplyResources(Me.Label4, "Label4")
         '
         'Label1
         '
@@ -1079,7 +1080,7 @@ Partial Class Frm_Calibrate_VoltCurrent_DC
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(75, 25)
         Me.Button1.TabIndex = 59
-        Me.Button1.Text = "校准"
+        resources.ApplyResources(Me.Button1, "Button1")
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Button3
