@@ -283,23 +283,8 @@ Public Class ControllerTests
     ''' </summary>
     <Fact>
     Public Sub TheUpdateCheckAnswersFromTheUpdateServer()
-        Dim folder = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/update"))
-        Using server = Process.Start(New ProcessStartInfo("python3", "-m http.server 8100 -b 127.0.0.1") With {.UseShellExecute = False, .WorkingDirectory = folder, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        Using server = ServeUpdate(UpdateFolder)
             Try
-                ' Its request log is not the tests' output.
-                server.BeginErrorReadLine()
-                server.BeginOutputReadLine()
-                Dim until = DateTime.Now.AddSeconds(10)
-                Do
-                    Try
-                        Using c As New TcpClient("127.0.0.1", 8100)
-                        End Using
-                        Exit Do
-                    Catch ex As SocketException
-                        Assert.True(DateTime.Now < until, "the update server did not start")
-                        Threading.Thread.Sleep(100)
-                    End Try
-                Loop
                 Program.RunAndStop(Sub()
                           HGM8100N.My.MySettings.Default.UpdateXmlUrl = "http://127.0.0.1:8100/HGM8100.xml"
                           HGM8100N.My.MySettings.Default.UpdatePingAddress = "127.0.0.1"
@@ -328,6 +313,79 @@ Public Class ControllerTests
             End Try
         End Using
     End Sub
+
+    ''' <summary>
+    ''' With a newer version on the update server, 升级 hands the download's address (UpdateExeUrl,
+    ''' the version, ".rar") to the browser, the explorer stand-in beside the program, which saves
+    ''' the file in the downloads folder; the program stays open.
+    ''' </summary>
+    <Fact>
+    Public Sub TheUpgradeDownloadsTheNewVersionThroughTheBrowser()
+        Dim root = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        Dim served = IO.Directory.CreateDirectory(IO.Path.Combine(root, "update")).FullName
+        Dim downloads = IO.Path.Combine(root, "Downloads")
+        Dim xml = IO.File.ReadAllText(IO.Path.Combine(UpdateFolder, "HGM8100.xml"))
+        IO.File.WriteAllText(IO.Path.Combine(served, "HGM8100.xml"), xml.Replace(">1.0.0.0</VersionNumber>", ">1.2.0.0</VersionNumber>"))
+        IO.File.WriteAllBytes(IO.Path.Combine(served, "HGM81001.2.0.0.rar"), {})
+        ' The stand-in saves in the folder XDG_DOWNLOAD_DIR names; a started program inherits it.
+        Dim keptDownloads = Environment.GetEnvironmentVariable("XDG_DOWNLOAD_DIR")
+        Environment.SetEnvironmentVariable("XDG_DOWNLOAD_DIR", downloads)
+        Try
+            Using server = ServeUpdate(served)
+                Try
+                    Program.RunAndStop(Sub()
+                              HGM8100N.My.MySettings.Default.UpdateXmlUrl = "http://127.0.0.1:8100/HGM8100.xml"
+                              HGM8100N.My.MySettings.Default.UpdatePingAddress = "127.0.0.1"
+                              HGM8100N.My.MySettings.Default.UpdateExeUrl = "http://127.0.0.1:8100/HGM8100"
+                              Dim main = Program.Start("HGM8110V/L/CAN", "1", "TCP/IP")
+                              HGM8100N.My.MyProject.Forms.Frm_UpDate = Nothing
+                              Dim look As New Timer With {.Interval = 100}
+                              AddHandler look.Tick, Sub()
+                                                        Dim dlg = HGM8100N.My.MyProject.Forms.m_Frm_UpDate
+                                                        If dlg Is Nothing OrElse Not dlg.Visible Then Return
+                                                        look.Stop()
+                                                        dlg.Button1.PerformClick()
+                                                    End Sub
+                              look.Start()
+                              main.在线更新ToolStripMenuItem.PerformClick()
+                              look.Dispose()
+                              Assert.True(Ui.WaitFor(Function() IO.File.Exists(IO.Path.Combine(downloads, "HGM81001.2.0.0.rar")), 20000), "nothing landed in the downloads folder")
+                              Assert.True(main.Visible)
+                          End Sub)
+                Finally
+                    server.Kill()
+                End Try
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DOWNLOAD_DIR", keptDownloads)
+            IO.Directory.Delete(root, True)
+        End Try
+    End Sub
+
+    Private Shared ReadOnly UpdateFolder As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/update"))
+
+    ''' <summary>
+    ''' Serves a folder with Python's plain server on 127.0.0.1:8100, as the README serves the update
+    ''' stand-in, and waits until it answers.
+    ''' </summary>
+    Private Shared Function ServeUpdate(ByVal folder As String) As Process
+        Dim server = Process.Start(New ProcessStartInfo("python3", "-m http.server 8100 -b 127.0.0.1") With {.UseShellExecute = False, .WorkingDirectory = folder, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        ' Its request log is not the tests' output.
+        server.BeginErrorReadLine()
+        server.BeginOutputReadLine()
+        Dim until = DateTime.Now.AddSeconds(10)
+        Do
+            Try
+                Using c As New TcpClient("127.0.0.1", 8100)
+                End Using
+                Return server
+            Catch ex As SocketException
+                If DateTime.Now > until Then server.Kill()
+                Assert.True(DateTime.Now < until, "the update server did not start")
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop
+    End Function
 
     ''' <summary>
     ''' The word conversions the pages and the link rest on: signed and unsigned views of 16- and
