@@ -178,6 +178,9 @@ Public Class Frm_Translate
 
             FrmMain.ToolStripProgressBar1.Value = (i * 15) \ (DataGridView1.RowCount - 1)
         Next
+        ' ByteNum holds the characters the loop found in neither table; with the new method, step
+        ' 14 writes their glyphs after the strings only when this is set.
+        ZK_Info.LangString_WriteZk = Len(ByteNum) <> 0
 
         ' The character write flags are set only when the loop left something in OtherStrWord.
         If Len(OtherStrWord) <> 0 Then

@@ -101,6 +101,33 @@ Public Class ControllerTests
         WriteRegister(1308, 200)
     End Sub
 
+    ''' <summary>
+    ''' Chooses a language file with the translation tool's language button. The open dialog runs its
+    ''' own loop, where a timer types the file's name and presses Open.
+    ''' </summary>
+    Private Shared Sub PickLanguageFile(ByVal tool As Frm_Translate, ByVal file As String)
+        Dim pick As New Timer With {.Interval = 100}
+        Dim ticks = 0
+        AddHandler pick.Tick, Sub()
+                                  Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                                  If dlg Is Nothing Then Return
+                                  Dim name = dlg.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "")
+                                  Dim open = dlg.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Open")
+                                  ticks += 1
+                                  If name Is Nothing OrElse open Is Nothing Then
+                                      ' Not the dialog expected: it is closed so the test fails instead of waiting.
+                                      If ticks > 50 Then dlg.Close()
+                                      Return
+                                  End If
+                                  pick.Stop()
+                                  name.Text = file
+                                  open.PerformClick()
+                              End Sub
+        pick.Start()
+        tool.Button1.PerformClick()
+        pick.Dispose()
+    End Sub
+
     <Fact>
     Public Sub OverTcpTheProgramReadsTheModelAndTheConfigurationThatThePagesShow()
         Using standIn As New StandIn("--model HGM8152 --version 52 --usb off")
@@ -215,6 +242,47 @@ Public Class ControllerTests
     End Sub
 
     ''' <summary>
+    ''' The translation tool's Write over USB on a controller of the newer layout (HGM8110 from version
+    ''' 52): step 14 writes the texts, then the glyphs of the characters in neither of the
+    ''' controller's tables and their codes into the code table.
+    ''' </summary>
+    <Fact>
+    Public Sub OnANewerControllerTheTranslationToolWritesTheGlyphsOfNewCharactersAfterTheTexts()
+        Dim translation = IO.Path.Combine(IO.Path.GetTempPath(), "hgm" & Process.GetCurrentProcess().Id & ".lang")
+        Dim lines = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "EnglishH.lang"), Text.Encoding.Unicode)
+        lines(0) = "发电油压低"
+        IO.File.WriteAllLines(translation, lines, Text.Encoding.Unicode)
+        Using standIn As New StandIn("--model HGM8110V/L/CAN --version 52")
+            ' The controller's fixed table (register 14000 and on): two characters.
+            WriteRegister(14000, 2)
+            WriteRegister(14001, AscW("发"c))
+            WriteRegister(14002, AscW("电"c))
+            Try
+                Program.RunAndStop(Sub()
+                          Dim main = Program.Start("HGM8110V/L/CAN", "1", "USB")
+                          Assert.True(Connected(8110))
+                          Assert.True(Ui.WaitFor(Function() Not Define.ComCmd.ReadUcode, 10000))
+                          main.系统工具TToolStripMenuItem.PerformClick()
+                          Dim tool = Assert.IsType(Of Frm_Translate)(Define.fr)
+                          PickLanguageFile(tool, translation)
+                          tool.Button2.PerformClick()
+                          Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 30000))
+                          Assert.EndsWith(": " & Common.Info(ParaSet.info_Text.模块配置写入完成), Ui.Messages(0))
+                      End Sub)
+                ' The texts went first, then the new glyphs from the start of the glyph area, 24 bytes a character.
+                Assert.True(standIn.Log.FindIndex(Function(l) l.StartsWith("bytes " & Mod_ComProtocol.HGM9500_mainotherString_Addr & " ")) <
+                            standIn.Log.FindIndex(Function(l) l.StartsWith("bytes " & Mod_ComProtocol.HGM9500_Chinese_Addr & " ")))
+                Dim expected = String.Concat("油压低".Select(Function(c) Mod_ComProtocol.GetZiku(AscW(c))))
+                Assert.Equal(expected, String.Concat(ReadGlyphBytes(Mod_ComProtocol.HGM9500_Chinese_Addr, 3 * 24).Select(Function(b) b.ToString("X2"))))
+                ' The code table: the count of new characters and their codes.
+                Assert.Equal({3, AscW("油"c), AscW("压"c), AscW("低"c)}, {ReadRegister(21001), ReadRegister(21004), ReadRegister(21005), ReadRegister(21006)})
+            Finally
+                IO.File.Delete(translation)
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The translation tool's Write over USB: the new characters of the chosen language file get
     ''' their glyphs written after the controller's own (WorkMain steps 12 and 13), their codes
     ''' into the code table, then the texts (step 14).
@@ -239,27 +307,7 @@ Public Class ControllerTests
                           Assert.Equal("发电", Define.StrWord)
                           main.系统工具TToolStripMenuItem.PerformClick()
                           Dim tool = Assert.IsType(Of Frm_Translate)(Define.fr)
-                          ' The open dialog runs its own loop, where this timer picks the file.
-                          Dim pick As New Timer With {.Interval = 100}
-                          Dim ticks = 0
-                          AddHandler pick.Tick, Sub()
-                                                    Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
-                                                    If dlg Is Nothing Then Return
-                                                    Dim name = dlg.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "")
-                                                    Dim open = dlg.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Open")
-                                                    ticks += 1
-                                                    If name Is Nothing OrElse open Is Nothing Then
-                                                        ' Not the dialog expected: it is closed so the test fails instead of waiting.
-                                                        If ticks > 50 Then dlg.Close()
-                                                        Return
-                                                    End If
-                                                    pick.Stop()
-                                                    name.Text = translation
-                                                    open.PerformClick()
-                                                End Sub
-                          pick.Start()
-                          tool.Button1.PerformClick()
-                          pick.Dispose()
+                          PickLanguageFile(tool, translation)
                           Assert.Equal("油压低", tool.DataGridView1.Item(2, 0).Value)
                           tool.Button2.PerformClick()
                           Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 30000))
