@@ -35,10 +35,13 @@ Partial Public Class FrmMain
         Dim node As TreeNode = TreeView1.SelectedNode
         If node IsNot Nothing AndAlso node.Level = 1 Then node = node.Parent
         If node Is Nothing OrElse node.Level <> 0 OrElse node.Index <> 2 Then Exit Sub
+        Dim child As Integer = If(TreeView1.SelectedNode.Level = 1, TreeView1.SelectedNode.Index, -1)
         PNodeIndex = 2
         ChildIndex = 1
         TreeLanguage()
-        TreeView1.Nodes(2).Expand()
+        ' With no entry selected, Mono's tree selects its first one at the next click: the entry the
+        ' key was pressed on is selected again.
+        TreeView1.SelectedNode = If(child < 0, TreeView1.Nodes(2), TreeView1.Nodes(2).Nodes(child))
     End Sub
 
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -182,7 +182,7 @@ Public Class ControllerTests
                       Assert.True(Connected(8111))
                       Program.Open(main, "模块校准")
                       Assert.DoesNotContain("数据校准", Program.AllNodes(main.TreeView1.Nodes).Select(Function(n) n.Text))
-                      main.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New KeyPressEventArgs("c"c)})
+                      Program.PressKey(main, "c"c)
                       Dim cal = Assert.IsType(Of Frm_Calibrate_VoltCurrent_DC)(Program.Open(main, "数据校准"))
                       Assert.True(Ui.WaitFor(Function() cal.Label11.Text = "220", 10000))
                       cal.NumericUpDown6.Value = 230
@@ -190,6 +190,12 @@ Public Class ControllerTests
                           cal.Button6.PerformClick()
                           Assert.True(Ui.WaitFor(Function() Define.ComCmd.WriteJZData = 0 AndAlso Define.OperatePower = 1, 10000))
                       End Using
+                      ' A rebuild keeps the entry while it is selected and drops it once another one is.
+                      main.简体中文ToolStripMenuItem.PerformClick()
+                      Assert.Contains("数据校准", Program.AllNodes(main.TreeView1.Nodes).Select(Function(n) n.Text))
+                      Program.Open(main, "模块校准")
+                      main.简体中文ToolStripMenuItem.PerformClick()
+                      Assert.DoesNotContain("数据校准", Program.AllNodes(main.TreeView1.Nodes).Select(Function(n) n.Text))
                   End Sub)
             Assert.Equal(1045, ReadRegister(Mod_ComProtocol.CompanyJZAddr + 10))
         End Using

@@ -80,6 +80,37 @@ Public Class FormTests
         Assert.Empty(escaped)
     End Sub
 
+    ''' <summary>
+    ''' A language switch from either menu with a page open gives the page its own captions in that
+    ''' language and leaves its title and the values it shows; leaving it afterwards still stores them.
+    ''' </summary>
+    <Fact>
+    Public Sub ALanguageSwitchTranslatesTheOpenPageAndKeepsItsTitleAndValues()
+        Ui.Run(Sub()
+                   Dim main = Program.Start("HGM8110V/L/CAN", "0")
+                   Define.IndataConfig(90) = 400
+                   Define.IndataConfig(110) = 110
+                   Dim gens = DirectCast(Open(main, "发电机电压"), Frm_Gens)
+                   Assert.Equal("110%(440V)", gens.Label33.Text)
+                   ' FrmMain's resources hold a Label1 and a Panel1 too, docked.
+                   Dim docks = {gens.Label1.Dock, gens.Panel1.Dock}
+                   For Each s In {(main.英文EnglishToolStripMenuItem, "Set Value", "AC System"), (main.繁体中文ToolStripMenuItem, "閾值", "交流系統"),
+                                  (main.英文ToolStripMenuItem, "Set Value", "AC System"), (main.简体中文ToolStripMenuItem, "阈值", "交流系统")}
+                       s.Item1.PerformClick()
+                       Assert.Same(gens, Define.fr)
+                       Assert.Equal("发电机电压", gens.Text)
+                       Assert.Equal(s.Item2, gens.Label14.Text)
+                       Assert.Equal(s.Item3, gens.Label1.Text)
+                       Assert.Equal(docks, {gens.Label1.Dock, gens.Panel1.Dock})
+                       Assert.Equal("110%(440V)", gens.Label33.Text)
+                   Next
+                   Open(main, "发电机选项")
+                   Assert.Equal(110, CInt(Define.IndataConfig(110)))
+                   Assert.Empty(Ui.Messages)
+               End Sub)
+        Assert.Empty(escaped)
+    End Sub
+
     <Fact>
     Public Sub GsmPageShowsTheNumbersAndActionAndOpensItsDetailWindows()
         Ui.Run(Sub()
@@ -185,9 +216,8 @@ Public Class FormTests
     Public Sub DcCalibrationPageReadsItsBlockShowsReadingsAndKeepsTheReferences()
         Ui.Run(Sub()
                    Dim main = Program.Start("HGM8110DC", "0")
-                   ' The tree builders add this entry only while FrmMain's PNodeIndex is 2 and its
-                   ' ChildIndex 1, which nothing in the program sets: the test adds it where they would.
-                   main.TreeView1.Nodes(2).Nodes.Add("数据校准")
+                   Program.Open(main, "模块校准")
+                   Program.PressKey(main, "c"c)
                    HoldWorker(main)
                    Define.RealTimeData(31) = 231
                    Define.RealTimeData(48) = 125

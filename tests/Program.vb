@@ -59,6 +59,11 @@ Public Module Program
                End Sub)
     End Sub
 
+    ''' <summary>A key pressed in the main window: its KeyPress, as KeyPreview raises it first.</summary>
+    Public Sub PressKey(ByVal main As FrmMain, ByVal key As Char)
+        main.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New KeyPressEventArgs(key)})
+    End Sub
+
     ''' <summary>The nodes of a tree, each followed by those below it.</summary>
     Public Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
         Dim list As New List(Of TreeNode)
