@@ -81,31 +81,37 @@ Public Class FormTests
     End Sub
 
     ''' <summary>
-    ''' A language switch from either menu with a page open gives the page its own captions in that
-    ''' language and leaves its title and the values it shows; leaving it afterwards still stores them.
+    ''' A language switch from either menu with a tree page open opens it anew in that language,
+    ''' the title and the tree's texts included, with the values it showed, and leaving it
+    ''' afterwards still stores them. A page the menu opened stays and takes its own resources
+    ''' in that language, none of the main window's.
     ''' </summary>
     <Fact>
-    Public Sub ALanguageSwitchTranslatesTheOpenPageAndKeepsItsTitleAndValues()
+    Public Sub ALanguageSwitchOpensThePageInThatLanguageWithItsValues()
         Ui.Run(Sub()
                    Dim main = Program.Start("HGM8110V/L/CAN", "0")
                    Define.IndataConfig(90) = 400
                    Define.IndataConfig(110) = 110
                    Dim gens = DirectCast(Open(main, "发电机电压"), Frm_Gens)
-                   Assert.Equal("110%(440V)", gens.Label33.Text)
-                   ' FrmMain's resources hold a Label1 and a Panel1 too, docked.
-                   Dim docks = {gens.Label1.Dock, gens.Panel1.Dock}
-                   For Each s In {(main.英文EnglishToolStripMenuItem, "Set Value", "AC System"), (main.繁体中文ToolStripMenuItem, "閾值", "交流系統"),
-                                  (main.英文ToolStripMenuItem, "Set Value", "AC System"), (main.简体中文ToolStripMenuItem, "阈值", "交流系统")}
+                   For Each s In {(main.英文EnglishToolStripMenuItem, "Gen Voltage", "Set Value", "Over Voltage Warn"), (main.繁体中文ToolStripMenuItem, "發電機電壓", "閾值", "過壓警告"),
+                                  (main.英文ToolStripMenuItem, "Gen Voltage", "Set Value", "Over Voltage Warn"), (main.简体中文ToolStripMenuItem, "发电机电压", "阈值", "过压警告")}
                        s.Item1.PerformClick()
-                       Assert.Same(gens, Define.fr)
-                       Assert.Equal("发电机电压", gens.Text)
-                       Assert.Equal(s.Item2, gens.Label14.Text)
-                       Assert.Equal(s.Item3, gens.Label1.Text)
-                       Assert.Equal(docks, {gens.Label1.Dock, gens.Panel1.Dock})
+                       gens = Assert.IsType(Of Frm_Gens)(Define.fr)
+                       Assert.True(gens.Visible)
+                       Assert.Equal({s.Item2, s.Item2}, {gens.Text, main.TreeView1.SelectedNode.Text})
+                       Assert.Equal(s.Item3, gens.Label14.Text)
+                       Assert.Equal(s.Item4, gens.CheckBox3.Text)
                        Assert.Equal("110%(440V)", gens.Label33.Text)
                    Next
                    Open(main, "发电机选项")
                    Assert.Equal(110, CInt(Define.IndataConfig(110)))
+                   ' FrmMain's resources hold a Button1 too, hidden.
+                   main.系统工具TToolStripMenuItem.PerformClick()
+                   Dim tool = Assert.IsType(Of Frm_Translate)(Define.fr)
+                   main.英文EnglishToolStripMenuItem.PerformClick()
+                   Assert.Same(tool, Define.fr)
+                   Assert.True(tool.Button1.Visible)
+                   Assert.Equal("Language", tool.Button1.Text)
                    Assert.Empty(Ui.Messages)
                End Sub)
         Assert.Empty(escaped)
