@@ -32,16 +32,36 @@ Partial Public Class FrmMain
     ''' tree builders add 数据校准 for (child 1 of top-level node 2) and rebuilds the tree.
     ''' </summary>
     Private Sub FrmMain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        Dim node As TreeNode = TreeView1.SelectedNode
-        If node IsNot Nothing AndAlso node.Level = 1 Then node = node.Parent
-        If node Is Nothing OrElse node.Level <> 0 OrElse node.Index <> 2 Then Exit Sub
-        Dim child As Integer = If(TreeView1.SelectedNode.Level = 1, TreeView1.SelectedNode.Index, -1)
+        Dim path As List(Of Integer) = SelectedPath()
+        If path.Count = 0 OrElse path.Count > 2 OrElse path(0) <> 2 Then Exit Sub
         PNodeIndex = 2
         ChildIndex = 1
         TreeLanguage()
         ' With no entry selected, Mono's tree selects its first one at the next click: the entry the
         ' key was pressed on is selected again.
-        TreeView1.SelectedNode = If(child < 0, TreeView1.Nodes(2), TreeView1.Nodes(2).Nodes(child))
+        SelectPath(path)
+    End Sub
+
+    ''' <summary>The indices of the selected entry and of those above it, the top-level one first; none when nothing is selected.</summary>
+    Private Function SelectedPath() As List(Of Integer)
+        Dim path As New List(Of Integer)
+        Dim node As TreeNode = TreeView1.SelectedNode
+        Do While node IsNot Nothing
+            path.Insert(0, node.Index)
+            node = node.Parent
+        Loop
+        Return path
+    End Function
+
+    ''' <summary>Selects the entry at the path SelectedPath gave, in a tree rebuilt since.</summary>
+    Private Sub SelectPath(ByVal path As List(Of Integer))
+        Dim node As TreeNode = Nothing
+        Dim nodes As TreeNodeCollection = TreeView1.Nodes
+        For Each i As Integer In path
+            node = nodes(i)
+            nodes = node.Nodes
+        Next
+        TreeView1.SelectedNode = node
     End Sub
 
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -165,23 +165,11 @@ Partial Public Class FrmMain
                 ' The selected entry is selected again in the rebuilt tree when its page is the one
                 ' open: the page then opens anew with its title and the texts the tree sets in the
                 ' new language, and saves and reads its values as on any change of entry.
-                Dim path As New List(Of Integer)
-                Dim node As TreeNode = TreeView1.SelectedNode
-                Do While node IsNot Nothing
-                    path.Insert(0, node.Index)
-                    node = node.Parent
-                Loop
+                Dim path As List(Of Integer) = SelectedPath()
                 Dim reopen As Boolean = path.Count > 0 AndAlso Define.fr.Text = Label1.Text
                 TreeLanguage()
                 changeLanguage(cultureName, Me)
-                If reopen Then
-                    Dim nodes As TreeNodeCollection = TreeView1.Nodes
-                    For Each i As Integer In path
-                        node = nodes(i)
-                        nodes = node.Nodes
-                    Next
-                    TreeView1.SelectedNode = node
-                End If
+                If reopen Then SelectPath(path)
             Else
                 ' The current child is closed before the tree is rebuilt. Only the voltage/current
                 ' calibration form is reopened below, and any other child stays closed.
