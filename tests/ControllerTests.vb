@@ -101,33 +101,6 @@ Public Class ControllerTests
         WriteRegister(1308, 200)
     End Sub
 
-    ''' <summary>
-    ''' Chooses a language file with the translation tool's language button. The open dialog runs its
-    ''' own loop, where a timer types the file's name and presses Open.
-    ''' </summary>
-    Private Shared Sub PickLanguageFile(ByVal tool As Frm_Translate, ByVal file As String)
-        Dim pick As New Timer With {.Interval = 100}
-        Dim ticks = 0
-        AddHandler pick.Tick, Sub()
-                                  Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
-                                  If dlg Is Nothing Then Return
-                                  Dim name = dlg.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "")
-                                  Dim open = dlg.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Open")
-                                  ticks += 1
-                                  If name Is Nothing OrElse open Is Nothing Then
-                                      ' Not the dialog expected: it is closed so the test fails instead of waiting.
-                                      If ticks > 50 Then dlg.Close()
-                                      Return
-                                  End If
-                                  pick.Stop()
-                                  name.Text = file
-                                  open.PerformClick()
-                              End Sub
-        pick.Start()
-        tool.Button1.PerformClick()
-        pick.Dispose()
-    End Sub
-
     <Fact>
     Public Sub OverTcpTheProgramReadsTheModelAndTheConfigurationThatThePagesShow()
         Using standIn As New StandIn("--model HGM8152 --version 52 --usb off")
@@ -316,7 +289,7 @@ Public Class ControllerTests
                           Assert.True(Ui.WaitFor(Function() Not Define.ComCmd.ReadUcode, 10000))
                           main.系统工具TToolStripMenuItem.PerformClick()
                           Dim tool = Assert.IsType(Of Frm_Translate)(Define.fr)
-                          PickLanguageFile(tool, translation)
+                          Program.PickLanguageFile(tool, translation)
                           tool.Button2.PerformClick()
                           Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 30000))
                           Assert.EndsWith(": " & Common.Info(ParaSet.info_Text.模块配置写入完成), Ui.Messages(0))
@@ -359,7 +332,7 @@ Public Class ControllerTests
                           Assert.Equal("发电", Define.StrWord)
                           main.系统工具TToolStripMenuItem.PerformClick()
                           Dim tool = Assert.IsType(Of Frm_Translate)(Define.fr)
-                          PickLanguageFile(tool, translation)
+                          Program.PickLanguageFile(tool, translation)
                           Assert.Equal("油压低", tool.DataGridView1.Item(2, 0).Value)
                           tool.Button2.PerformClick()
                           Assert.True(Ui.WaitFor(Function() Ui.Messages.Count > 0, 30000))

@@ -257,22 +257,8 @@ Public Class FormTests
                    Assert.Equal("语言选择", tool.Button1.Text)
                    Assert.False(tool.Button2.Enabled)
 
-                   ' The open dialog runs its own loop, where this timer picks the file.
                    Dim chosen = Path.Combine(Application.StartupPath, "HighMultiLang", "English.lang")
-                   Dim pick As New Timer With {.Interval = 100}
-                   AddHandler pick.Tick, Sub()
-                                             Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
-                                             If dlg Is Nothing Then Return
-                                             pick.Stop()
-                                             Dim name = dlg.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "")
-                                             Dim openButton = dlg.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Open")
-                                             If name Is Nothing OrElse openButton Is Nothing Then dlg.Close() : Return
-                                             name.Text = chosen
-                                             openButton.PerformClick()
-                                         End Sub
-                   pick.Start()
-                   tool.Button1.PerformClick()
-                   pick.Dispose()
+                   Program.PickLanguageFile(tool, chosen)
 
                    Dim standard = File.ReadAllLines(Path.Combine(Application.StartupPath, "ChineseH.lang"), Encoding.Unicode)
                    Dim english = File.ReadAllLines(chosen, Encoding.Unicode)

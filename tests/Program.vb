@@ -64,6 +64,33 @@ Public Module Program
         main.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New KeyPressEventArgs(key)})
     End Sub
 
+    ''' <summary>
+    ''' Chooses a language file with the translation tool's language button. The open dialog runs its
+    ''' own loop, where a timer types the file's name and presses Open.
+    ''' </summary>
+    Public Sub PickLanguageFile(ByVal tool As Frm_Translate, ByVal file As String)
+        Dim pick As New Timer With {.Interval = 100}
+        Dim ticks = 0
+        AddHandler pick.Tick, Sub()
+                                  Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                                  If dlg Is Nothing Then Return
+                                  Dim name = dlg.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "")
+                                  Dim open = dlg.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Open")
+                                  ticks += 1
+                                  If name Is Nothing OrElse open Is Nothing Then
+                                      ' Not the dialog expected: it is closed so the test fails instead of waiting.
+                                      If ticks > 50 Then dlg.Close()
+                                      Return
+                                  End If
+                                  pick.Stop()
+                                  name.Text = file
+                                  open.PerformClick()
+                              End Sub
+        pick.Start()
+        tool.Button1.PerformClick()
+        pick.Dispose()
+    End Sub
+
     ''' <summary>The nodes of a tree, each followed by those below it.</summary>
     Public Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
         Dim list As New List(Of TreeNode)
