@@ -270,8 +270,9 @@ Public Class Frm_GSM
         If InitValue(1) = 0 Then
        
             ' The grey hint text is never written. It is saved as length 0 with the words cleared,
-            ' so the strings compared here must match what Info returns for 输入站点信息.
-            If text.Text <> ParaSet.info_Text_C(48) And text.Text <> ParaSet.info_Text_E(48) Then
+            ' so the strings compared here must match what Info returns for 输入站点信息, in any of
+            ' the three languages: after a language switch the page saves under the new one.
+            If text.Text <> ParaSet.info_Text_C(48) And text.Text <> ParaSet.info_Text_TW(48) And text.Text <> ParaSet.info_Text_E(48) Then
                 IndataConfig(234) = Len(text.Text)
                 While tmaxcount < (bitint - 2)
                     tmaxcount += 2
@@ -294,7 +295,7 @@ Public Class Frm_GSM
 
         ElseIf InitValue(1) = 2 Then
 
-            If text.Text <> ParaSet.info_Text_TW(48) And text.Text <> ParaSet.info_Text_E(48) Then
+            If text.Text <> ParaSet.info_Text_C(48) And text.Text <> ParaSet.info_Text_TW(48) And text.Text <> ParaSet.info_Text_E(48) Then
                 IndataConfig(234) = Len(text.Text)
                 While tmaxcount < (bitint - 2)
                     tmaxcount += 2
@@ -315,7 +316,7 @@ Public Class Frm_GSM
 
             End If
         ElseIf InitValue(1) = 1 Then
-            If text.Text <> ParaSet.info_Text_C(48) And text.Text <> ParaSet.info_Text_E(48) Then
+            If text.Text <> ParaSet.info_Text_C(48) And text.Text <> ParaSet.info_Text_TW(48) And text.Text <> ParaSet.info_Text_E(48) Then
 
                 ' This stores the character count, not the byte count.
                 IndataConfig(234) = Len(text.Text)
@@ -324,13 +325,13 @@ Public Class Frm_GSM
                         If d16 > &H80 Then
                             c16 = d16 And &HFF
                         Else
-                            c16 = Cuint16(ASC_New(Mid(text.Text, tmincount, 1)))
+                            c16 = Cuint16(Cint16(ASC_New(Mid(text.Text, tmincount, 1))))
                             tmincount += 1
                             d16 = 0
                         End If
                         If tmincount <= Len(text.Text) Then
                             tmaxcount += 1
-                            d16 = Cuint16(ASC_New(Mid(text.Text, tmincount, 1)))
+                            d16 = Cuint16(Cint16(ASC_New(Mid(text.Text, tmincount, 1))))
                             tmincount += 1
                             If d16 > 128 Then
                                 c16 = (d16 << 8) + (c16 >> 8)

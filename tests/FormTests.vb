@@ -105,6 +105,15 @@ Public Class FormTests
                    Next
                    Open(main, "发电机选项")
                    Assert.Equal(110, CInt(Define.IndataConfig(110)))
+                   ' The GSM page's hint in the language left is not stored as site information; a number is kept.
+                   main.繁体中文ToolStripMenuItem.PerformClick()
+                   Dim gsm = DirectCast(Open(main, "GSM"), Frm_GSM)
+                   Assert.Equal("輸入站點信息", gsm.TextBox6.Text)
+                   gsm.TextBox1.Text = "139"
+                   main.英文ToolStripMenuItem.PerformClick()
+                   gsm = Assert.IsType(Of Frm_GSM)(Define.fr)
+                   Assert.Equal({"Enter site information", "139"}, {gsm.TextBox6.Text, gsm.TextBox1.Text})
+                   Assert.Equal(0, CInt(Define.IndataConfig(234)))
                    ' FrmMain's resources hold a Button1 too, hidden.
                    main.系统工具TToolStripMenuItem.PerformClick()
                    Dim tool = Assert.IsType(Of Frm_Translate)(Define.fr)
