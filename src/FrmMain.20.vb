@@ -30,8 +30,11 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' A key pressed while 模块校准 or one of its entries is selected stores the selection the
     ''' tree builders add 数据校准 for (child 1 of top-level node 2) and rebuilds the tree.
+    ''' KeyPreview brings the keys typed into a page's controls here too: those are left to the
+    ''' page. (The page an entry opens takes the focus, so a key right after the click is counted.)
     ''' </summary>
     Private Sub FrmMain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        If Define.fr.ContainsFocus AndAlso Define.fr.ActiveControl IsNot Nothing Then Exit Sub
         Dim path As List(Of Integer) = SelectedPath()
         If path.Count = 0 OrElse path.Count > 2 OrElse path(0) <> 2 Then Exit Sub
         PNodeIndex = 2

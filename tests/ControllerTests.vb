@@ -155,9 +155,13 @@ Public Class ControllerTests
                       Assert.True(Connected(8111))
                       Program.Open(main, "模块校准")
                       Assert.DoesNotContain("数据校准", Program.AllNodes(main.TreeView1.Nodes).Select(Function(n) n.Text))
-                      Program.PressKey(main, "c"c)
+                      Program.PressKey(main, main.TreeView1, "c"c)
                       Dim cal = Assert.IsType(Of Frm_Calibrate_VoltCurrent_DC)(Program.Open(main, "数据校准"))
                       Assert.True(Ui.WaitFor(Function() cal.Label11.Text = "220", 10000))
+                      ' A key typed into the page's box is the box's: the tree stays as it is.
+                      Dim selected = main.TreeView1.SelectedNode
+                      Program.PressKey(main, cal.NumericUpDown6, "2"c)
+                      Assert.Same(selected, main.TreeView1.SelectedNode)
                       cal.NumericUpDown6.Value = 230
                       Using password = AnswerPassword("2468")
                           cal.Button6.PerformClick()

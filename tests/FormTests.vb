@@ -232,7 +232,7 @@ Public Class FormTests
         Ui.Run(Sub()
                    Dim main = Program.Start("HGM8110DC", "0")
                    Program.Open(main, "模块校准")
-                   Program.PressKey(main, "c"c)
+                   Program.PressKey(main, main.TreeView1, "c"c)
                    HoldWorker(main)
                    Define.RealTimeData(31) = 231
                    Define.RealTimeData(48) = 125

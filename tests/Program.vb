@@ -59,8 +59,10 @@ Public Module Program
                End Sub)
     End Sub
 
-    ''' <summary>A key pressed in the main window: its KeyPress, as KeyPreview raises it first.</summary>
-    Public Sub PressKey(ByVal main As FrmMain, ByVal key As Char)
+    ''' <summary>A key pressed on a control of the main window: its KeyPress, as KeyPreview raises it first.</summary>
+    Public Sub PressKey(ByVal main As FrmMain, ByVal focused As Control, ByVal key As Char)
+        focused.Focus()
+        Assert.True(focused.ContainsFocus)
         main.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New KeyPressEventArgs(key)})
     End Sub
 
