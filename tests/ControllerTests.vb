@@ -92,6 +92,15 @@ Public Class ControllerTests
         Return Ui.WaitFor(Function() Define.RealTimeData IsNot Nothing AndAlso Define.RealTimeData(170) = code, 15000)
     End Function
 
+    ''' <summary>A copy in the temporary folder of a language file beside the program, its first text replaced.</summary>
+    Private Shared Function LanguageFileStartingWith(ByVal file As String, ByVal firstText As String) As String
+        Dim translation = IO.Path.Combine(IO.Path.GetTempPath(), "hgm" & Process.GetCurrentProcess().Id & ".lang")
+        Dim lines = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, file), Text.Encoding.Unicode)
+        lines(0) = firstText
+        IO.File.WriteAllLines(translation, lines, Text.Encoding.Unicode)
+        Return translation
+    End Function
+
     ''' <summary>Seeds the registers that Frm_Gens's general page shows: rated voltage 231 V at 1302 (IndataConfig(90)), the others in their bars' ranges.</summary>
     Private Shared Sub SeedGenerator()
         WriteRegister(1301, 4)
@@ -277,10 +286,7 @@ Public Class ControllerTests
     ''' </summary>
     <Fact>
     Public Sub OnANewerControllerTheTranslationToolWritesTheGlyphsOfNewCharactersAfterTheTexts()
-        Dim translation = IO.Path.Combine(IO.Path.GetTempPath(), "hgm" & Process.GetCurrentProcess().Id & ".lang")
-        Dim lines = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "EnglishH.lang"), Text.Encoding.Unicode)
-        lines(0) = "发电油压低"
-        IO.File.WriteAllLines(translation, lines, Text.Encoding.Unicode)
+        Dim translation = LanguageFileStartingWith("EnglishH.lang", "发电油压低")
         Using standIn As New StandIn("--model HGM8110V/L/CAN --version 52")
             ' The controller's fixed table (register 14000 and on): two characters.
             WriteRegister(14000, 2)
@@ -318,10 +324,7 @@ Public Class ControllerTests
     ''' </summary>
     <Fact>
     Public Sub TheTranslationToolWritesTheGlyphsOfNewCharactersOverUsb()
-        Dim translation = IO.Path.Combine(IO.Path.GetTempPath(), "hgm" & Process.GetCurrentProcess().Id & ".lang")
-        Dim lines = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "HGM815Xlanguage", "English.lang"), Text.Encoding.Unicode)
-        lines(0) = "油压低"
-        IO.File.WriteAllLines(translation, lines, Text.Encoding.Unicode)
+        Dim translation = LanguageFileStartingWith(IO.Path.Combine("HGM815Xlanguage", "English.lang"), "油压低")
         Using standIn As New StandIn("--model HGM8151 --version 40")
             ' The controller's code table (older layout): two standard characters, no others.
             WriteRegister(21000, 2)
