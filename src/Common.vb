@@ -662,6 +662,7 @@ Module Common
 
         Com_Hold = True
         Do
+            tryNum = 3
             If ComStyle = 2 Then
                 ' Over USB each request carries at most 93 registers; over serial and TCP the
                 ' limit is 120. Over USB the address byte is replaced by a rolling counter that
@@ -867,6 +868,7 @@ Loop1:
                 tryNum -= 1
                 If tryNum <= 0 Then Exit Do
             Loop
+            If Not res Then Exit Do
             ' Functions 1, 5 and 6 are never split. ByteNum is reset so the next chunk works out
             ' its own reply length.
             If DataLeng > h And FunNum <> 1 And FunNum <> 5 And FunNum <> 6 Then
@@ -1808,7 +1810,7 @@ Err1:
                             strOneChar = " "
                         End If
                         P2 += 1
-                        If InStr(StrWord, strOneChar) = 0 And InStr(OtherStrWord, strOneChar) = 0 Then
+                        If strOneChar <> " " And InStr(StrWord, strOneChar) = 0 And InStr(OtherStrWord, strOneChar) = 0 Then
                             If LabelStr = False Then
                                 OtherStrWord &= strOneChar
                                 OtherStrWordUcode &= Mid(Hex(ASC_New(strOneChar) + 65536), 2, 4)
@@ -2108,6 +2110,8 @@ JumAlphabet:
         Catch ex As Exception
             Com.DropDownWidth = CType(ScreenWidth, Int32)
             Exit Sub
+        Finally
+            G.Dispose()
         End Try
 
     End Sub
