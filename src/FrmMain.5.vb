@@ -46,6 +46,7 @@ Partial Public Class FrmMain
 
             End If
         End With
+        saveFileDlg.Dispose()
 
     End Sub
 

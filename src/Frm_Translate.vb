@@ -294,6 +294,7 @@ Public Class Frm_Translate
         If result = Windows.Forms.DialogResult.OK Then
             SaveOtherChange(fileDlg.FileName)
         End If
+        fileDlg.Dispose()
     End Sub
 
 End Class
