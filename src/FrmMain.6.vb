@@ -37,7 +37,7 @@ Partial Public Class FrmMain
                 ' always the first line.
                 Print(fa, "控制器型号=" & InitValue(0) & vbCrLf)
                 For i = 0 To 694
-                    If i >= 303 And i < 713 Then
+                    If i >= 276 And i < 713 Then
                         ' Values above 32768 are shown through Cint16 rather than raw. 32768
                         ' itself falls to the raw branch.
                         If IndataConfig(i) > 32768 Then
@@ -45,7 +45,7 @@ Partial Public Class FrmMain
                         Else
                             ErroInfo = GetName(i) & "=" & IndataConfig(i)
                         End If
-                        If i >= 303 And i <= 281 Then
+                        If i >= 276 And i <= 281 Then
                             GetNameNum = i - 129
                         ElseIf i >= 285 And i <= 292 Then
                             GetNameNum = i - 132
@@ -218,13 +218,13 @@ Partial Public Class FrmMain
                 ' scripts.
                 Print(fa, "控制器型號=" & InitValue(0) & vbCrLf)
                 For i = 0 To 694
-                    If i >= 303 And i < 713 Then
+                    If i >= 276 And i < 713 Then
                         If IndataConfig(i) > 32768 Then
                             ErroInfo = GetName(i) & "=" & Cint16(IndataConfig(i))
                         Else
                             ErroInfo = GetName(i) & "=" & IndataConfig(i)
                         End If
-                        If i >= 303 And i <= 281 Then
+                        If i >= 276 And i <= 281 Then
                             GetNameNum = i - 129
                         ElseIf i >= 285 And i <= 292 Then
                             GetNameNum = i - 132
@@ -378,13 +378,13 @@ Partial Public Class FrmMain
                 ' texts.
                 Print(fa, "Controller Type=" & InitValue(0) & vbCrLf)
                 For i = 0 To 694
-                    If i >= 303 And i < 713 Then
+                    If i >= 276 And i < 713 Then
                         If IndataConfig(i) > 32768 Then
                             ErroInfo = GetName(i) & "=" & Cint16(IndataConfig(i))
                         Else
                             ErroInfo = GetName(i) & "=" & IndataConfig(i)
                         End If
-                        If i >= 303 And i <= 281 Then
+                        If i >= 276 And i <= 281 Then
                             GetNameNum = i - 129
                         ElseIf i >= 285 And i <= 292 Then
                             GetNameNum = i - 132
@@ -751,29 +751,29 @@ Partial Public Class FrmMain
                 ReDim Preserve GetNameStr(507)
                 ErroInfo = Nothing
                 If CDbl(InitValue(1)) = 0 Then
-                    GetNameStr(500) = "网络使能=" & IIf(IndataConfig(i) = 0, "不使能", "使能")
-                    GetNameStr(501) = "模块MAC地址 =" & IndataConfig(966) & "." & IndataConfig(967) & "." & IndataConfig(968) & "." & IndataConfig(969)
+                    GetNameStr(500) = "网络使能=" & IIf(IndataConfig(965) = 0, "不使能", "使能")
+                    GetNameStr(501) = "模块MAC地址 =" & IndataConfig(966) & "." & IndataConfig(967) & "." & IndataConfig(968) & "." & IndataConfig(969) & "." & IndataConfig(970) & "." & IndataConfig(971)
                     GetNameStr(502) = "模块ip地址 =" & IndataConfig(972) & "." & IndataConfig(973) & "." & IndataConfig(974) & "." & IndataConfig(975)
                     GetNameStr(503) = "子网掩码 =" & IndataConfig(976) & "." & IndataConfig(977) & "." & IndataConfig(978) & "." & IndataConfig(979)
                     GetNameStr(504) = "网关地址 =" & IndataConfig(980) & "." & IndataConfig(981) & "." & IndataConfig(982) & "." & IndataConfig(983)
                     GetNameStr(505) = "DNS地址 =" & IndataConfig(984) & "." & IndataConfig(985) & "." & IndataConfig(986) & "." & IndataConfig(987)
-                    GetNameStr(506) = "SD卡使能=" & IIf(IndataConfig(i) = 0, "不使能", "使能")
+                    GetNameStr(506) = "SD卡使能=" & IIf(IndataConfig(988) = 0, "不使能", "使能")
                 ElseIf CDbl(InitValue(1)) = 2 Then
-                    GetNameStr(500) = "網絡使能=" & IIf(IndataConfig(i) = 0, "不使能", "使能")
-                    GetNameStr(501) = "模塊MAC地址 =" & IndataConfig(966) & "." & IndataConfig(967) & "." & IndataConfig(968) & "." & IndataConfig(969)
+                    GetNameStr(500) = "網絡使能=" & IIf(IndataConfig(965) = 0, "不使能", "使能")
+                    GetNameStr(501) = "模塊MAC地址 =" & IndataConfig(966) & "." & IndataConfig(967) & "." & IndataConfig(968) & "." & IndataConfig(969) & "." & IndataConfig(970) & "." & IndataConfig(971)
                     GetNameStr(502) = "模塊ip地址 =" & IndataConfig(972) & "." & IndataConfig(973) & "." & IndataConfig(974) & "." & IndataConfig(975)
                     GetNameStr(503) = "子網掩碼 =" & IndataConfig(976) & "." & IndataConfig(977) & "." & IndataConfig(978) & "." & IndataConfig(979)
                     GetNameStr(504) = "網關地址 =" & IndataConfig(980) & "." & IndataConfig(981) & "." & IndataConfig(982) & "." & IndataConfig(983)
                     GetNameStr(505) = "DNS地址 =" & IndataConfig(984) & "." & IndataConfig(985) & "." & IndataConfig(986) & "." & IndataConfig(987)
-                    GetNameStr(506) = "SD卡使能=" & IIf(IndataConfig(i) = 0, "不使能", "使能")
+                    GetNameStr(506) = "SD卡使能=" & IIf(IndataConfig(988) = 0, "不使能", "使能")
                 Else
-                    GetNameStr(500) = "Network=" & IIf(IndataConfig(i) = 0, "Disable", "Enable")
-                    GetNameStr(501) = "MAC =" & IndataConfig(966) & "." & IndataConfig(967) & "." & IndataConfig(968) & "." & IndataConfig(969)
+                    GetNameStr(500) = "Network=" & IIf(IndataConfig(965) = 0, "Disable", "Enable")
+                    GetNameStr(501) = "MAC =" & IndataConfig(966) & "." & IndataConfig(967) & "." & IndataConfig(968) & "." & IndataConfig(969) & "." & IndataConfig(970) & "." & IndataConfig(971)
                     GetNameStr(502) = "IP Address =" & IndataConfig(972) & "." & IndataConfig(973) & "." & IndataConfig(974) & "." & IndataConfig(975)
                     GetNameStr(503) = "Subnet mask =" & IndataConfig(976) & "." & IndataConfig(977) & "." & IndataConfig(978) & "." & IndataConfig(979)
                     GetNameStr(504) = "Gateway =" & IndataConfig(980) & "." & IndataConfig(981) & "." & IndataConfig(982) & "." & IndataConfig(983)
                     GetNameStr(505) = "DNS =" & IndataConfig(984) & "." & IndataConfig(985) & "." & IndataConfig(986) & "." & IndataConfig(987)
-                    GetNameStr(506) = "SD card=" & IIf(IndataConfig(i) = 0, "Disable", "Enable")
+                    GetNameStr(506) = "SD card=" & IIf(IndataConfig(988) = 0, "Disable", "Enable")
                 End If
             End If
             ' Lines come out in slot order, not register order. Slots that were never filled are
