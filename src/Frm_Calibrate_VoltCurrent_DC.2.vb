@@ -21,8 +21,9 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Return
             End If
         Catch ex As Exception
-            ' An overflow in Convert.ToUInt16 (a result below 0 or above 65535) ends here without
-            ' a message, while the offset buttons show one.
+            ' An overflow in Convert.ToUInt16 (a result below 0 or above 65535) ends here with
+            ' the same message that the offset buttons show.
+            MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
             Return
         End Try
 
@@ -49,6 +50,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Return
             End If
         Catch ex As Exception
+            MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
             Return
         End Try
 
@@ -337,6 +339,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Return
             End If
         Catch ex As Exception
+            MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
             Return
         End Try
 
@@ -356,6 +359,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Return
             End If
         Catch ex As Exception
+            MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
             Return
         End Try
 
@@ -374,6 +378,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Return
             End If
         Catch ex As Exception
+            MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
             Return
         End Try
 

@@ -298,8 +298,9 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Exit Sub
             End If
         Catch ex As Exception
-            ' Any conversion or arithmetic failure abandons the click silently, with nothing
-            ' queued.
+            ' Any conversion or arithmetic failure, such as a coefficient past 65535, gets the
+            ' same message, with nothing queued.
+            MsgBox(Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             Exit Sub
         End Try
         ' The code minus CompanyJZAddr equals the JZSJData index this coefficient was read from
@@ -325,6 +326,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             Exit Sub
         End Try
         ' Code 11 matches JZSJData(11), the source of GenVolt(1)'s coefficient.
@@ -346,6 +348,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             Exit Sub
         End Try
         ' Code 12 matches JZSJData(12), the source of GenVolt(2)'s coefficient.
@@ -380,6 +383,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             Exit Sub
         End Try
         ComCmd.WriteJZData = 4 + CompanyJZAddr
@@ -435,6 +439,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             Exit Sub
         End Try
         ' Codes 13–15 match JZSJData 13–15, the coefficients of Current(0)–Current(2).
@@ -456,6 +461,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             Exit Sub
         End Try
         ComCmd.WriteJZData = 14 + CompanyJZAddr
@@ -476,6 +482,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             Exit Sub
         End Try
         ComCmd.WriteJZData = 15 + CompanyJZAddr
@@ -523,6 +530,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
             End If
 
         Catch ex As Exception
+            MsgBox(Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             Exit Sub
         End Try
         ComCmd.WriteJZData = 13 + CompanyJZAddr
@@ -564,6 +572,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent_DC
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             Exit Sub
         End Try
         ' Code 17 matches JZSJData(17), the source of SensorD(5)'s coefficient.
