@@ -158,7 +158,7 @@ Public Class Frm_GSM
                     c16 = textByteL
                     b(i) = c16
                     i += 1
-                    c16 = (c16 << 8) + Cint16(textByteH)
+                    c16 = textByteH
                     c(t) = c16
                     t += 1
 
@@ -334,7 +334,7 @@ Public Class Frm_GSM
                             d16 = Cuint16(Cint16(ASC_New(Mid(text.Text, tmincount, 1))))
                             tmincount += 1
                             If d16 > 128 Then
-                                c16 = (d16 << 8) + (c16 >> 8)
+                                c16 = ((d16 >> 8) << 8) + c16
                                 tmaxcount += 1
                             Else
                                 c16 = c16 + (d16 << 8)
