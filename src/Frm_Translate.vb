@@ -57,14 +57,18 @@ Public Class Frm_Translate
 
         i = 0
 
+        For Each row As DataGridViewRow In DataGridView1.Rows
+            row.Cells(ColumnIndex).Value = Nothing
+        Next
+
         Try
             ' Line n of the file goes to row n, so the standard and translation files pair up only
             ' by line position.
             While tempfile.Peek() >= 0
                 oneline = tempfile.ReadLine
 
-                ' Rows are only ever added, never removed, so a shorter file leaves the rows
-                ' beyond its end from an earlier load.
+                ' Rows are only ever added, never removed; the column was cleared above, so rows
+                ' beyond the end of a shorter file are left empty.
                 If DataGridView1.RowCount <= i Then
                     DataGridView1.RowCount = i + 1
                 End If
@@ -92,10 +96,10 @@ Public Class Frm_Translate
         Try
             tempfile = My.Computer.FileSystem.OpenTextFileWriter(filename, False, New System.Text.UnicodeEncoding)
             For i = 0 To DataGridView1.RowCount - 1 '行数
-                aLenstr = Len(DataGridView1.Item(2, i).Value.ToString)
+                aLenstr = Len(Convert.ToString(DataGridView1.Item(2, i).Value))
                 Dim mCount As Integer = 0
                 For j = 0 To aLenstr - 1
-                    tempByte = DataGridView1.Item(2, i).Value.ToString.Substring(j, 1)
+                    tempByte = Convert.ToString(DataGridView1.Item(2, i).Value).Substring(j, 1)
                     If ASC_New(tempByte) < 0 Or ASC_New(tempByte) > 256 Then
                         mCount = mCount + 2
                     Else : mCount = mCount + 1
@@ -129,6 +133,7 @@ Public Class Frm_Translate
 
         Catch ex As Exception
             If tempfile IsNot Nothing Then tempfile.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Info(ParaSet.info_Text.提示))
 
         End Try
 
