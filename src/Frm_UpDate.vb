@@ -216,7 +216,7 @@ Public Class Frm_UpDate
     Public Function ReadInformation() As ReturnInfo
         TreeView1.Nodes.Clear()
         Dim httpReq As System.Net.HttpWebRequest
-        Dim httpResp As System.Net.HttpWebResponse
+        Dim httpResp As System.Net.HttpWebResponse = Nothing
         Dim httpClient As New WebClient
         Try
             If My.Computer.Network.IsAvailable = True Then
@@ -280,6 +280,9 @@ Public Class Frm_UpDate
         Catch ex As Exception
             Return ReturnInfo.网络连接失败
         Finally
+            If httpResp IsNot Nothing Then
+                httpResp.Close()
+            End If
             httpClient.Dispose()
         End Try
 
@@ -372,7 +375,7 @@ Public Class Frm_UpDate
         Dim Ver2_Array() As String
         Dim pattern As String
         Dim ivar As Byte
-        pattern = "^(\d\.){3}\d$"
+        pattern = "^(\d+\.){3}\d+$"
         Dim myReg As Regex = New Regex(pattern)
         Ver1 = Trim(Ver1.Replace("V", ""))
         Ver1 = Trim(Ver1.Replace("v", ""))
