@@ -7,7 +7,7 @@ Partial Public Class Frm_实时_8110ZDC
     ''' Alarm lists from the previous pass, one row per severity, kept so that each list box is
     ''' rebuilt only when its contents change.
     ''' </summary>
-    Public ActionStr(5, 50) As String
+    Public ActionStr(5, 783) As String
     Friend WithEvents ListBox5 As System.Windows.Forms.ListBox
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents Label45 As System.Windows.Forms.Label
@@ -23,9 +23,9 @@ Partial Public Class Frm_实时_8110ZDC
     Public Sub AlarmsDisplay()
         Dim i As UInt16, J As UInt16
         ' Row = severity (0 shutdown, 1 trip and stop, 2 trip, 3 warning, 4 indication). Column =
-        ' position within that list, in bit order. Each row holds at most 51 names.
-        Dim PCAlarmStr(5, 50) As String
-        Dim AlarmCount(5) As Byte
+        ' position within that list, in bit order. Each row can hold a name for every alarm bit.
+        Dim PCAlarmStr(5, 783) As String
+        Dim AlarmCount(5) As UInt16
         ' Name i belongs to alarm bit i and is fetched as GetActionName(16 + i), so bit 0 uses
         ' entry 16 and bit 783 uses entry 799.
         Dim ActionName(783) As String
@@ -97,9 +97,9 @@ Partial Public Class Frm_实时_8110ZDC
 
             End If
 
-            ' Only the first 20 entries of a row are compared with the last pass. At the first
+            ' Every entry of a row is compared with the last pass. At the first
             ' difference, the box is refilled from the new row and the comparison stops.
-            For j = 0 To 19
+            For j = 0 To 783
                 If ActionStr(0, j) <> PCAlarmStr(0, j) Then
                     ListBox1.Items.Clear()
                     ' Counts are 1-based here, so entry i - 1 is added. A count of 0 leaves the
@@ -111,7 +111,7 @@ Partial Public Class Frm_实时_8110ZDC
                 End If
             Next j
 
-            For j = 0 To 19
+            For j = 0 To 783
                 If ActionStr(1, j) <> PCAlarmStr(1, j) Then
                     ListBox2.Items.Clear()
                     For i = 1 To AlarmCount(1)
@@ -121,7 +121,7 @@ Partial Public Class Frm_实时_8110ZDC
                 End If
             Next
 
-            For j = 0 To 19
+            For j = 0 To 783
                 If ActionStr(2, j) <> PCAlarmStr(2, j) Then
                     ListBox3.Items.Clear()
                     For i = 1 To AlarmCount(2)
@@ -131,7 +131,7 @@ Partial Public Class Frm_实时_8110ZDC
                 End If
             Next
 
-            For j = 0 To 19
+            For j = 0 To 783
                 If ActionStr(3, j) <> PCAlarmStr(3, j) Then
                     ListBox4.Items.Clear()
                     For i = 1 To AlarmCount(3)
@@ -141,7 +141,7 @@ Partial Public Class Frm_实时_8110ZDC
                 End If
             Next
 
-            For j = 0 To 19
+            For j = 0 To 783
                 If ActionStr(4, j) <> PCAlarmStr(4, j) Then
                     ListBox5.Items.Clear()
                     For i = 1 To AlarmCount(4)
@@ -193,7 +193,7 @@ Partial Public Class Frm_实时_8110ZDC
                 ElseIf InitValue(1) = 2 Then
                     Label44.Text = "跳閘停機 (" & CStr(ListBox2.Items.Count) & ")"
                 ElseIf InitValue(1) = 1 Then
-                    Label44.Text = "Trip and stop"
+                    Label44.Text = "Trip and stop (" & CStr(ListBox2.Items.Count) & ")"
                 End If
                 Label44.Visible = True
                 If Label44.BackColor = System.Drawing.Color.Purple Then
