@@ -34,6 +34,10 @@ Public Class Frm_curve8
     Private Sub Frm_curve8_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         XNums = New NumericUpDown() {NumericUpDown1, NumericUpDown2, NumericUpDown3, NumericUpDown4, NumericUpDown5, NumericUpDown6, NumericUpDown7, NumericUpDown8}
         YNums = New NumericUpDown() {NumericUpDown9, NumericUpDown10, NumericUpDown11, NumericUpDown12, NumericUpDown13, NumericUpDown14, NumericUpDown15, NumericUpDown16}
+        ' Y may be negative, down to the lowest value Button1_Click can store through Cuint16.
+        For Each YNum As NumericUpDown In YNums
+            YNum.Minimum = Short.MinValue
+        Next
 
         Sensor_Addr1 = FlexSensor8
         ' Each sensor owns a 35-entry block starting at &H9BA. X points sit at offsets &H13 to
@@ -154,22 +158,18 @@ Public Class Frm_curve8
         If (CurrentPoint > -1) Then
             If (_Series.YScreenToValue(e.y) > AxTChart1.Axis.Left.Maximum) Then
                 _Series.PointValue(CurrentPoint) = AxTChart1.Axis.Left.Maximum
-            ElseIf (_Series.YScreenToValue(e.y) < AxTChart1.Axis.Left.Minimum) Then
-
-
-                _Series.PointValue(CurrentPoint) = AxTChart1.Axis.Left.Minimum
-
-
             Else
 
                 ' Temperature curves are recognised only by the form caption containing the sensor
                 ' name in one of three languages. They may go down to -60, and all other curves
-                ' stop at 0.
+                ' stop at 0. Only then is Y held at the visible axis minimum.
                 If _Series.YScreenToValue(e.y) < 0 And Not (Text.Contains("温度传感器") Or Text.Contains("溫度傳感器") Or Text.Contains("Temperature Sensor")) Then
                     '温度传感器曲线设置最小量程为-60
                     _Series.PointValue(CurrentPoint) = 0
                 ElseIf _Series.YScreenToValue(e.y) < -60 And (Text.Contains("温度传感器") Or Text.Contains("溫度傳感器") Or Text.Contains("Temperature Sensor")) Then
                     _Series.PointValue(CurrentPoint) = -60
+                ElseIf (_Series.YScreenToValue(e.y) < AxTChart1.Axis.Left.Minimum) Then
+                    _Series.PointValue(CurrentPoint) = AxTChart1.Axis.Left.Minimum
                 Else
                     _Series.PointValue(CurrentPoint) = _Series.YScreenToValue(e.y)
                 End If
@@ -180,7 +180,7 @@ Public Class Frm_curve8
             If (Format(_Series.XScreenToValue(e.x), "0") > AxTChart1.Axis.Bottom.Maximum) Then
                 _Series.ValueLists(0).Value(CurrentPoint) = AxTChart1.Axis.Bottom.Maximum
             ElseIf (Format(_Series.XScreenToValue(e.x), "0") < AxTChart1.Axis.Bottom.Minimum) Then
-                _Series.ValueLists(0).Value(CurrentPoint) = AxTChart1.Axis.Bottom.Minimum
+                _Series.ValueLists(0).Value(CurrentPoint) = Math.Max(0, AxTChart1.Axis.Bottom.Minimum)
             ElseIf Format(_Series.XScreenToValue(e.x), "0") < 0 Then
                 _Series.ValueLists(0).Value(CurrentPoint) = 0
             Else
@@ -190,9 +190,9 @@ Public Class Frm_curve8
             ' A point cannot pass its neighbours: X is held at the previous or next point's X,
             ' which keeps the order the X controls enforce. The test uses the pointer position,
             ' not the clamped value.
-            If ((CurrentPoint > 0) And (_Series.ValueLists(0).Value(CurrentPoint - 1) > Format(_Series.XScreenToValue(e.x), "0"))) Then
+            If ((CurrentPoint > 0) AndAlso (_Series.ValueLists(0).Value(CurrentPoint - 1) > Format(_Series.XScreenToValue(e.x), "0"))) Then
                 _Series.ValueLists(0).Value(CurrentPoint) = _Series.ValueLists(0).Value(CurrentPoint - 1)
-            ElseIf ((CurrentPoint < 7) And (_Series.ValueLists(0).Value(CurrentPoint + 1) < Format(_Series.XScreenToValue(e.x), "0"))) Then
+            ElseIf ((CurrentPoint < 7) AndAlso (_Series.ValueLists(0).Value(CurrentPoint + 1) < Format(_Series.XScreenToValue(e.x), "0"))) Then
                 _Series.ValueLists(0).Value(CurrentPoint) = _Series.ValueLists(0).Value(CurrentPoint + 1)
             End If
 
@@ -558,14 +558,22 @@ Public Class Frm_curve8
                 IndataConfig(Sensor_Addr + &H13 + ii) = AxTChart1.Series(0).ValueLists(0).Value(ii)
 
                 ''Y值
-                IndataConfig(Sensor_Addr + &H1B + ii) = Cuint16(AxTChart1.Series(0).PointValue(ii))
+                If AxTChart1.Tools(1).asAnnotation.Text = "°F" Then
+                    IndataConfig(Sensor_Addr + &H1B + ii) = Cuint16((AxTChart1.Series(0).PointValue(ii) - 32) / 1.8)
+                Else
+                    IndataConfig(Sensor_Addr + &H1B + ii) = Cuint16(AxTChart1.Series(0).PointValue(ii))
+                End If
             Next
         ElseIf Curve_Type = 2 Then
             For ii = 0 To 7
                 IndataConfig(Sensor_Addr + &H13 + ii) = AxTChart1.Series(0).ValueLists(0).Value(ii)
 
                 ''Y值
-                IndataConfig(Sensor_Addr + &H1B + ii) = Cuint16(AxTChart1.Series(0).PointValue(ii))
+                If AxTChart1.Tools(1).asAnnotation.Text = "°F" Then
+                    IndataConfig(Sensor_Addr + &H1B + ii) = Cuint16((AxTChart1.Series(0).PointValue(ii) - 32) / 1.8)
+                Else
+                    IndataConfig(Sensor_Addr + &H1B + ii) = Cuint16(AxTChart1.Series(0).PointValue(ii))
+                End If
             Next
         ElseIf Curve_Type = 3 Then
             For ii = 0 To 7
@@ -659,13 +667,13 @@ Public Class Frm_curve8
             Next
             AxTChart1.Axis.Left.SetMinMax((AxTChart1.Axis.Left.Minimum + 1 - 32) / 1.8 - 5, (AxTChart1.Axis.Left.Maximum - 32) / 1.8)
             AxTChart1.Series(0).ValueFormat = "##0.##"
-
-            '修改控件显示
-            For ii As Integer = 0 To 7
-                XNums(ii).Value = AxTChart1.Series(0).ValueLists(0).Value(ii)
-                YNums(ii).Value = AxTChart1.Series(0).PointValue(ii)
-            Next
         End If
+
+        '修改控件显示
+        For ii As Integer = 0 To 7
+            XNums(ii).Value = AxTChart1.Series(0).ValueLists(0).Value(ii)
+            YNums(ii).Value = AxTChart1.Series(0).PointValue(ii)
+        Next
     End Sub
 
     Private Sub NumericUpDown8_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown8.ValueChanged, NumericUpDown7.ValueChanged, NumericUpDown6.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown4.ValueChanged, NumericUpDown3.ValueChanged, NumericUpDown2.ValueChanged, NumericUpDown1.ValueChanged
