@@ -34,6 +34,10 @@ Public Class Frm_curve8_8100Z
                      NumericUpDown5, NumericUpDown6, NumericUpDown7, NumericUpDown8}
         YNums = New NumericUpDown() {NumericUpDown9, NumericUpDown10, NumericUpDown11, NumericUpDown12, _
                      NumericUpDown13, NumericUpDown14, NumericUpDown15, NumericUpDown16}
+        ' Y may be negative, down to the lowest value Button1_Click can store through CShort.
+        For Each YNum As NumericUpDown In YNums
+            YNum.Minimum = Short.MinValue
+        Next
 
         Sensor_Addr1 = FlexSensor8
         ' Each sensor owns a 35-entry block of settings. X points sit at offsets 19..26 and Y
@@ -100,8 +104,8 @@ Public Class Frm_curve8_8100Z
                     StrMinY = DisCurve.Points(i).Y
                 End If
 
-                ' NumericUpDown throws when Value is set outside Minimum..Maximum, so every point
-                ' must lie within the boxes' 0..60000 range.
+                ' NumericUpDown throws when Value is set outside Minimum..Maximum, so every X must
+                ' lie within 0..60000 and every Y within the Y boxes' range set in Frm_curve8_Load.
                 XNums(i).Value = DisCurve.Points(i).X
                 YNums(i).Value = DisCurve.Points(i).Y
 
@@ -139,17 +143,15 @@ Public Class Frm_curve8_8100Z
 
         Dim a As Double = AxTChart1.Series(0).YScreenToValue(e.y)
         With AxTChart1.Series(0)
-            ' Y is clamped to the visible axis first, then to the sensor floor: 0 for most curves,
-            ' -60 for temperature curves. Temperature curves are recognised only from the window
+            ' Y is clamped to the visible axis maximum and the sensor floor first, then to the
+            ' visible axis minimum. The floor is 0 for most curves and -60 for temperature curves.
+            ' Temperature curves are recognised only from the window
             ' caption in three languages, so changing the Curve_Caption text changes which floor
             ' applies.
             If CurrentPoint > -1 Then
                 '曲线向上超过上限时，用上限值
                 If .YScreenToValue(e.y) > AxTChart1.Axis.Left.Maximum Then
                     .PointValue(CurrentPoint) = AxTChart1.Axis.Left.Maximum
-                    '曲线向下超过下限时，用下限值
-                ElseIf .YScreenToValue(e.y) < AxTChart1.Axis.Left.Minimum Then
-                    .PointValue(CurrentPoint) = AxTChart1.Axis.Left.Minimum
                     '机油、     流量      曲线    不能小于0
                 ElseIf (.YScreenToValue(e.y) < 0) And _
                         (Not (Me.Text.Contains("温度传感器")) And _
@@ -162,6 +164,9 @@ Public Class Frm_curve8_8100Z
                          (Me.Text.Contains("溫度傳感器")) Or _
                          (Me.Text.Contains("Temperature Sensor"))) Then
                     .PointValue(CurrentPoint) = -60
+                    '曲线向下超过下限时，用下限值
+                ElseIf .YScreenToValue(e.y) < AxTChart1.Axis.Left.Minimum Then
+                    .PointValue(CurrentPoint) = AxTChart1.Axis.Left.Minimum
                 Else : .PointValue(CurrentPoint) = .YScreenToValue(e.y)
                 End If
                 '曲线向右超过右轴时，用右轴值
@@ -169,7 +174,7 @@ Public Class Frm_curve8_8100Z
                     .ValueLists(0).Value(CurrentPoint) = AxTChart1.Axis.Bottom.Maximum
                     '曲线向左超过左轴时，用左轴值
                 ElseIf Format(.XScreenToValue(e.x), "0") < AxTChart1.Axis.Bottom.Minimum Then
-                    .ValueLists(0).Value(CurrentPoint) = AxTChart1.Axis.Bottom.Minimum
+                    .ValueLists(0).Value(CurrentPoint) = Math.Max(0, AxTChart1.Axis.Bottom.Minimum)
                 Else
                     If Format(.XScreenToValue(e.x), "0") < 0 Then
                         .ValueLists(0).Value(CurrentPoint) = 0
@@ -513,7 +518,11 @@ Public Class Frm_curve8_8100Z
                 ' Negative temperatures are stored as their 16-bit two's-complement word, e.g. -40
                 ' becomes 65496, and Refurbish_display turns values above 60000 back into
                 ' negatives. CShort rounds the Double and throws outside -32768..32767.
-                IndataConfig(Sensor_Addr + 27 + i) = Cuint16(CShort(AxTChart1.Series(0).PointValue(i)))
+                If (AxTChart1.Tools(1).asAnnotation.Text = "°F") Then
+                    IndataConfig(Sensor_Addr + 27 + i) = Cuint16(CShort((AxTChart1.Series(0).PointValue(i) - 32) / 1.8))
+                Else
+                    IndataConfig(Sensor_Addr + 27 + i) = Cuint16(CShort(AxTChart1.Series(0).PointValue(i)))
+                End If
             Next
         ElseIf Curve_Type = 2 Then
             For i = 0 To 7
@@ -594,14 +603,14 @@ Public Class Frm_curve8_8100Z
             Next
             AxTChart1.Axis.Left.SetMinMax((AxTChart1.Axis.Left.Minimum + 1 - 32) / 1.8 - 5, (AxTChart1.Axis.Left.Maximum - 32) / 1.8)
             AxTChart1.Series(0).ValueFormat = "##0.##"
-            ' Copying back into the boxes raises NumericUpDown16_ValueChanged, which may replace
-            ' the left axis range just set with its own MinY*0.9-5 to MaxY*1.1.
-            For i = 0 To 7
-                XNums(i).Value = AxTChart1.Series(0).ValueLists(0).Value(i)
-                YNums(i).Value = AxTChart1.Series(0).PointValue(i)
-            Next
             ' T(°C) = (T(°F) – 32.0) / 1.8
         End If
+        ' Copying back into the boxes raises NumericUpDown16_ValueChanged, which may replace
+        ' the left axis range just set with its own MinY*0.9-5 to MaxY*1.1.
+        For i = 0 To 7
+            XNums(i).Value = AxTChart1.Series(0).ValueLists(0).Value(i)
+            YNums(i).Value = AxTChart1.Series(0).PointValue(i)
+        Next
     End Sub
 
     '---------------------------------------------------------------
