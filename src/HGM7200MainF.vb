@@ -143,10 +143,10 @@ Module HGM7200MainF
                 Dim list_Byte As New List(Of Byte)
                 For i = 1 To Len(inString)
                     ch = Mid(inString, i, 1)  '源字符
-                    ' Codes 0 to 249 pass through as one byte, so CByte below cannot overflow. Any
+                    ' Codes 0 to 239 pass through as one byte, so CByte below cannot overflow. Any
                     ' other code is looked up and takes two bytes, high byte first. For example,
                     ' the third character of FixZk_Str becomes &HFA, &H02.
-                    If ASC_New(ch) >= 250 Or ASC_New(ch) < 0 Then      '定制字库首字节范围
+                    If ASC_New(ch) >= 240 Or ASC_New(ch) < 0 Then      '定制字库首字节范围
                         TypeOrder = InStr(ZK_Info.FixZk_Str, ch)    '定制字库
                         If TypeOrder > 0 Then
                             Inpos = &HFA00 + TypeOrder - 1
@@ -201,7 +201,8 @@ Module HGM7200MainF
                             ' LabelStrWord.
                             Inpos = InStr(OtherStrWord, ch) + Len(StrWord)
                             If Inpos = Len(StrWord) Then
-                                Inpos = InStr(LabelStrWord, ch) + Len(StrWord) + Len(OtherStrWord)
+                                Inpos = InStr(LabelStrWord, ch)
+                                If Inpos > 0 Then Inpos = Inpos + Len(StrWord) + Len(OtherStrWord)
                             End If '中文查不到
                         End If '英文查不到
                         If Inpos = 0 Then
@@ -822,7 +823,7 @@ Module HGM7200MainF
         ' False when Com_Hold is set, when the user cancels, or when the bar does not end at 100.
         Dim AddNum As UShort
         Dim WriteEnd As Boolean
-        Dim P As UShort
+        Dim P As Integer
         Dim ITMax As Short
         AddNum = 0
         WriteEnd = True
@@ -1243,7 +1244,7 @@ Module HGM7200MainF
             i = 2
             ' The StrWord count goes to ZKUcode_Addr itself and is written only when
             ' WStrWordUcodeFlag is set.
-            ReadWriteData(0, 6, ZKUcode_Addr, Len(StrWord), 0)  '写入中文行数
+            If Not ReadWriteData(0, 6, ZKUcode_Addr, Len(StrWord), 0) Then Exit Function '写入中文行数
         Else
             i = 2
         End If
