@@ -2,12 +2,12 @@ Imports System
 Partial Public Class HGM9560_Monitor
     Inherits System.Windows.Forms.Form
 
-    Public ActionStr(5, 50) As String
+    Public ActionStr(5, 543) As String
 
     Public Sub AlarmsDisplay()
         Dim i, j As UShort
-        Dim ActionStrr(5, 50) As String
-        Dim ActionNum(5) As Byte
+        Dim ActionStrr(5, 543) As String
+        Dim ActionNum(5) As UInt16
         ' 544 names cover bits 0 to 543, which is 34 status words of 16 bits.
         Dim ActionName(543) As String
         If ComData_Err Or Com_Err Then
@@ -33,16 +33,15 @@ Partial Public Class HGM9560_Monitor
             ' example, i = 37 reads word 3, bit 5.
             If BitDataN(i \ 16 + 1, i Mod 16) Then
                 ' Active alarms are appended in bit order to the row chosen by their type.
-                ' ActionNum keeps each row's count and next free slot, so a row holds at most 51
-                ' names.
+                ' ActionNum keeps each row's count and next free slot; a row can hold a name for
+                ' every bit.
                 ActionStrr(CInt(ActionType(i)), ActionNum(CInt(ActionType(i)))) = ActionName(i)
                 ActionNum(CInt(ActionType(i))) += 1
             End If
         Next i
-        ' Only the first 20 slots are compared with the last pass. The list is rebuilt only when
-        ' one of them differs, so a change confined to slot 20 or above leaves the list box as it
-        ' was.
-        For j = 0 To 19          '停机 报警
+        ' All 544 slots are compared with the last pass. The list is rebuilt only when one of
+        ' them differs.
+        For j = 0 To 543          '停机 报警
             If ActionStr(0, j) <> ActionStrr(0, j) Then
                 ListBox1.Items.Clear()
                 ' When the count is zero the loop adds nothing, so the list stays empty after
@@ -54,7 +53,7 @@ Partial Public Class HGM9560_Monitor
             End If
         Next j
 
-        For j = 0 To 19          '跳闸 停机
+        For j = 0 To 543          '跳闸 停机
             If ActionStr(1, j) <> ActionStrr(1, j) Then
                 ListBox2.Items.Clear()
                 For i = 1 To ActionNum(1)
@@ -64,7 +63,7 @@ Partial Public Class HGM9560_Monitor
             End If
         Next j
 
-        For j = 0 To 19         '分闸 报警
+        For j = 0 To 543         '分闸 报警
             If ActionStr(2, j) <> ActionStrr(2, j) Then
                 ListBox3.Items.Clear()
                 For i = 1 To ActionNum(2)
@@ -75,7 +74,7 @@ Partial Public Class HGM9560_Monitor
         Next j
 
 
-        For j = 0 To 19        '警告
+        For j = 0 To 543        '警告
             If ActionStr(3, j) <> ActionStrr(3, j) Then
                 ListBox4.Items.Clear()
                 For i = 1 To ActionNum(3)
@@ -85,7 +84,7 @@ Partial Public Class HGM9560_Monitor
             End If
         Next j
 
-        For j = 0 To 19           '指示
+        For j = 0 To 543           '指示
             If ActionStr(4, j) <> ActionStrr(4, j) Then
                 ListBox5.Items.Clear()
                 For i = 1 To ActionNum(4)
