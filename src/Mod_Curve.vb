@@ -31,7 +31,7 @@ Module Mod_Curve
         Dim selectCurve As CurveInfo
         If xmlD Is Nothing Then Exit Sub
         DGV.Rows.Clear()
-        Dim nodeRoot As XmlNode = xmlDoc.SelectSingleNode("//" & "Curve")
+        Dim nodeRoot As XmlNode = xmlD.SelectSingleNode("//" & "Curve")
         If nodeRoot Is Nothing Then Exit Sub
         Dim index As Integer = 0
         Dim ct As CurveType
