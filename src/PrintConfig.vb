@@ -66,7 +66,6 @@ Public Class PrintConfig
                 End If
             End If
             RowHeigth = sz.Height
-            dgvC.Dispose()
             For y As Integer = 0 To DGV.Rows.Count - 1
                 Dim dgvR As DataGridViewRow = DGV.Rows(y)
                 If dgvR.Cells(x).Value IsNot Nothing Then
@@ -75,7 +74,6 @@ Public Class PrintConfig
                         If orgColumnsWidth(x) < sz.Width Then orgColumnsWidth(x) = sz.Width
                     End If
                 End If
-                dgvR.Dispose()
             Next
         Next
     End Sub
@@ -118,7 +116,10 @@ Public Class PrintConfig
         Dim i As Integer
         ' The band above the table is always as tall as the title at 30pt, even on pages that
         ' carry no title.
-        Dim strMap As SizeF = e.Graphics.MeasureString(Title, New System.Drawing.Font("宋体", 30, System.Drawing.FontStyle.Bold))
+        Dim strMap As SizeF
+        Using titleFont As New System.Drawing.Font("宋体", 30, System.Drawing.FontStyle.Bold)
+            strMap = e.Graphics.MeasureString(Title, titleFont)
+        End Using
         MainStartHeigth = strMap.Height + e.MarginBounds.Top
         StartHeigth = MainStartHeigth
         StartPos = e.MarginBounds.Left
@@ -138,7 +139,7 @@ Public Class PrintConfig
             StartPos += ColumnsWidth(i)
         Next
         StartHeigth += RowHeigth 'Set top margin
-        Do While (hi < DGV.Rows.Count) And (StartHeigth < e.MarginBounds.Height)
+        Do While (hi < DGV.Rows.Count) And (StartHeigth + RowHeigth <= e.MarginBounds.Bottom)
             StartPos = e.MarginBounds.Left 'Set left margin
             Dim objValue As Object = New Object()
             Dim j As Integer = 0
@@ -152,9 +153,9 @@ Public Class PrintConfig
                 g.DrawLine(Pens.Black, StartPos, StartHeigth, StartPos, StartHeigth + RowHeigth)
                 StartPos += cellWidth
                 Try
-                    ' DBNull cells stay blank. An error in one cell is reported, and the rest of
+                    ' Empty and DBNull cells stay blank. An error in one cell is reported, and the rest of
                     ' the row is still drawn.
-                    If Not IsDBNull(DGV.Rows(hi).Cells(j).Value) Then
+                    If DGV.Rows(hi).Cells(j).Value IsNot Nothing AndAlso Not IsDBNull(DGV.Rows(hi).Cells(j).Value) Then
                         g.DrawString(DGV.Rows(hi).Cells(j).Value.ToString(), PrintFont, Brushes.Black, New RectangleF(StartPos - cellWidth + 2, StartHeigth + 3, cellWidth + 2, RowHeigth))
                     End If
                 Catch ex As Exception
@@ -171,14 +172,18 @@ Public Class PrintConfig
         If pNo = 1 Then
             If StartPos - e.MarginBounds.Left < strMap.Width Then
                 For i = 30 To 1 Step -1
-                    strMap = e.Graphics.MeasureString(Title, New System.Drawing.Font("宋体", i, System.Drawing.FontStyle.Bold))
-                    If strMap.Width < StartPos - e.MarginBounds.Left Then
-                        g.DrawString(Title, New System.Drawing.Font("宋体", i, System.Drawing.FontStyle.Bold), Brushes.Black, (StartPos - e.MarginBounds.Left - strMap.Width) / 2 + e.MarginBounds.Left, (MainStartHeigth - strMap.Height) / 2)
-                        Exit For
-                    End If
+                    Using stepFont As New System.Drawing.Font("宋体", i, System.Drawing.FontStyle.Bold)
+                        strMap = e.Graphics.MeasureString(Title, stepFont)
+                        If strMap.Width < StartPos - e.MarginBounds.Left Then
+                            g.DrawString(Title, stepFont, Brushes.Black, (StartPos - e.MarginBounds.Left - strMap.Width) / 2 + e.MarginBounds.Left, (MainStartHeigth - strMap.Height) / 2)
+                            Exit For
+                        End If
+                    End Using
                 Next
             Else
-                g.DrawString(Title, New System.Drawing.Font("宋体", 30, System.Drawing.FontStyle.Bold), Brushes.Black, (StartPos - e.MarginBounds.Left - strMap.Width) / 2 + e.MarginBounds.Left, (MainStartHeigth - strMap.Height) / 2)
+                Using titleFont As New System.Drawing.Font("宋体", 30, System.Drawing.FontStyle.Bold)
+                    g.DrawString(Title, titleFont, Brushes.Black, (StartPos - e.MarginBounds.Left - strMap.Width) / 2 + e.MarginBounds.Left, (MainStartHeigth - strMap.Height) / 2)
+                End Using
             End If
         End If
         ' These lines close the table with its bottom and right border.
@@ -241,8 +246,9 @@ Public Class PrintConfig
     ''' font.
     ''' </summary>
     Public Sub PrintPreviewFont()
-        FontDialog1.ShowDialog()
-        Me.PrintFont = FontDialog1.Font
+        If FontDialog1.ShowDialog() = DialogResult.OK Then
+            Me.PrintFont = FontDialog1.Font
+        End If
     End Sub
 
     Public Sub Print()
