@@ -225,7 +225,7 @@ Module WorkMain
                                         WorkNum = 0
                                         Exit Sub
                                     Else
-                                        For i As Integer = 0 To 11
+                                        For i As Integer = 0 To 4
                                             RealTimeDataDC(i) = InData(i)
                                         Next
                                     End If
@@ -1000,8 +1000,7 @@ Module WorkMain
                             Else
                                 WorkNum = 0
                             End If
-                        End If
-                        If WriteUcode() = False Then
+                        ElseIf WriteUcode() = False Then
                             WorkNum = 0
                         End If
                         ComCmd.WriteChars = False
@@ -1131,9 +1130,10 @@ Module WorkMain
                                 Exit Sub
                             Else
                                 ' A first count above 1000 is treated as an invalid header.
-                                ' WStrWordUcodeFlag is set and ReadUcode stays True.
+                                ' WStrWordUcodeFlag is set and ReadUcode is cleared.
                                 If InData(0) > 1000 Then
                                     WStrWordUcodeFlag = True
+                                    ComCmd.ReadUcode = False
                                     Exit Sub
                                 Else
                                     ZK_Num_HZ = InData(0)
@@ -1187,8 +1187,8 @@ Module WorkMain
                         End If
 
 
-                        ' Every early return above skips this line. ReadUcode then stays set and
-                        ' the read is tried again.
+                        ' The early returns on read errors above skip this line. ReadUcode then
+                        ' stays set and the read is tried again.
                         ComCmd.ReadUcode = False
                     End If
                 End If
