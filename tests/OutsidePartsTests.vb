@@ -238,6 +238,10 @@ Public Class OutsidePartsTests
                    Assert.Equal(40D, editor.NumericUpDown4.Value)
                    Assert.Equal(y, CInt(Math.Round(editor.NumericUpDown12.Value)))
                    Assert.True(DrawnPoints(chart)(3).Y < points(3).Y)
+                   ' The first point, which has no point before it, moves too.
+                   Dim first = DrawnPoints(chart)(0)
+                   Drag(chart, first, New Point(first.X, first.Y - 20))
+                   Assert.True(editor.NumericUpDown9.Value > 100D)
 
                    editor.Button1.PerformClick()
                    Assert.Equal(40, CInt(IndataConfig(2512)))
@@ -265,6 +269,14 @@ Public Class OutsidePartsTests
                    editor.Button1.PerformClick()
                    Assert.Equal(40, CInt(IndataConfig(2511)))
                    Assert.Equal(0, CInt(IndataConfig(2519)))
+
+                   ' A stored negative Y (65496 is -40) opens as -40.
+                   IndataConfig(2524) = 65496
+                   CType(fr.Controls.Find("Button1", True)(0), Button).PerformClick()
+                   Ui.Pump(300)
+                   editor = Application.OpenForms.OfType(Of Frm_curve8_8100Z).Single()
+                   Assert.Equal(-40D, editor.NumericUpDown16.Value)
+                   editor.Close()
                End Sub)
     End Sub
 End Class

@@ -31,6 +31,7 @@ Public Class PrintTests
                    ' Register 44 holds a value past the end of the action list: it prints as its number.
                    expected.Add(parameter & "44=" & Define.IndataConfig(44))
                    expected.Add(parameter & "1=" & Define.IndataConfig(1))
+                   expected.Add(parameter & "276=" & Define.IndataConfig(276))
                    ' Input port 1's function, named from the model's own input list.
                    expected.Add(parameter & "533=" & inputs(Define.IndataConfig(533)))
                    main.打印PToolStripMenuItem.PerformClick()
