@@ -551,7 +551,7 @@ Module Mod_ComProtocol
 #End Region
 
 #Region "PLC"
-    ' Twenty timers and twenty counters, as PLC_DebugData (Define.2.vb) names them.
+    ' Twenty timers and twenty counters, as PLC_DebugData (Define.Enums.vb) names them.
     Public PLC_Timer_Data(19) As UInt16
     Public PLC_Counter_Data(19) As UInt16
     ''' <summary>
