@@ -1477,7 +1477,7 @@ Err1:
     Public Sub ReadWords()
         Dim filepath As String
         Dim FNum, P1, DataNum As Int16
-        Dim a, b As String
+        Dim a As String
         Dim TypeNo As Byte
         Dim blnDataString, iFound As Boolean
         P1 = 0

@@ -117,8 +117,6 @@ Public Class Frm_curve8
             End If
 
             If MinYD > DisCurve.Points(ii).Y Then
-                Dim tmpB As Integer = DisCurve.Points(ii).Y
-
                 MinYD = DisCurve.Points(ii).Y
             End If
             '---------控件更改
@@ -148,11 +146,6 @@ Public Class Frm_curve8
     End Sub
 
     Private Sub AxTChart1_OnMouseMove(ByVal sender As System.Object, ByVal e As AxTeeChart.ITChartEvents_OnMouseMoveEvent) Handles AxTChart1.OnMouseMove
-        Dim maxd As Double = AxTChart1.Axis.Left.Maximum
-        Dim mind As Double = AxTChart1.Axis.Left.Minimum
-
-        Dim a1 As Double = AxTChart1.Series(0).YScreenToValue(e.y)
-
         Dim _Series As TeeChart.ISeries = AxTChart1.Series(0)
 
         If (CurrentPoint > -1) Then
@@ -527,11 +520,7 @@ Public Class Frm_curve8
                     End If
                 Next
             ElseIf AxTChart1.Tools(1).asAnnotation.Text = "kPa" Then
-                Dim classA As Double
-
                 For ii = 0 To 7
-                    classA = AxTChart1.Series(0).ValueLists(0).Value(ii)
-
                     IndataConfig(Sensor_Addr + &H13 + ii) = AxTChart1.Series(0).ValueLists(0).Value(ii)
 
                     ''Y值

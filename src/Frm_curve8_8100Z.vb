@@ -100,7 +100,6 @@ Public Class Frm_curve8_8100Z
                 If StrMaxY < DisCurve.Points(i).Y Then StrMaxY = DisCurve.Points(i).Y
 
                 If (StrMinY > DisCurve.Points(i).Y) Then
-                    Dim a = DisCurve.Points(i).Y
                     StrMinY = DisCurve.Points(i).Y
                 End If
 
@@ -137,17 +136,11 @@ Public Class Frm_curve8_8100Z
     Private Sub AxTChart1_OnMouseMove(ByVal sender As Object, _
                                       ByVal e As AxTeeChart.ITChartEvents_OnMouseMoveEvent) _
                                       Handles AxTChart1.OnMouseMove
-        Dim StrTempa, StrTempb As Double
-        StrTempa = AxTChart1.Axis.Left.Maximum
-        StrTempb = AxTChart1.Axis.Left.Minimum
-
-        Dim a As Double = AxTChart1.Series(0).YScreenToValue(e.y)
         With AxTChart1.Series(0)
             ' Y is clamped to the visible axis maximum and the sensor floor first, then to the
             ' visible axis minimum. The floor is 0 for most curves and -60 for temperature curves.
-            ' Temperature curves are recognised only from the window
-            ' caption in three languages, so changing the Curve_Caption text changes which floor
-            ' applies.
+            ' Temperature curves are recognised only from the window caption in three languages, so
+            ' changing the Curve_Caption text changes which floor applies.
             If CurrentPoint > -1 Then
                 '曲线向上超过上限时，用上限值
                 If .YScreenToValue(e.y) > AxTChart1.Axis.Left.Maximum Then
