@@ -97,9 +97,9 @@ Partial Public Class Frm_实时_8110ZDC
 
             End If
 
-            ' Every entry of a row is compared with the last pass. At the first
-            ' difference, the box is refilled from the new row and the comparison stops.
-            For j = 0 To 783
+            ' Every entry of a row is compared with the last pass. At the first difference, the box
+            ' is refilled from the new row and the comparison stops.
+            For j = 0 To UBound(PCAlarmStr, 2)
                 If ActionStr(0, j) <> PCAlarmStr(0, j) Then
                     ListBox1.Items.Clear()
                     ' Counts are 1-based here, so entry i - 1 is added. A count of 0 leaves the
@@ -111,7 +111,7 @@ Partial Public Class Frm_实时_8110ZDC
                 End If
             Next j
 
-            For j = 0 To 783
+            For j = 0 To UBound(PCAlarmStr, 2)
                 If ActionStr(1, j) <> PCAlarmStr(1, j) Then
                     ListBox2.Items.Clear()
                     For i = 1 To AlarmCount(1)
@@ -121,7 +121,7 @@ Partial Public Class Frm_实时_8110ZDC
                 End If
             Next
 
-            For j = 0 To 783
+            For j = 0 To UBound(PCAlarmStr, 2)
                 If ActionStr(2, j) <> PCAlarmStr(2, j) Then
                     ListBox3.Items.Clear()
                     For i = 1 To AlarmCount(2)
@@ -131,7 +131,7 @@ Partial Public Class Frm_实时_8110ZDC
                 End If
             Next
 
-            For j = 0 To 783
+            For j = 0 To UBound(PCAlarmStr, 2)
                 If ActionStr(3, j) <> PCAlarmStr(3, j) Then
                     ListBox4.Items.Clear()
                     For i = 1 To AlarmCount(3)
@@ -141,7 +141,7 @@ Partial Public Class Frm_实时_8110ZDC
                 End If
             Next
 
-            For j = 0 To 783
+            For j = 0 To UBound(PCAlarmStr, 2)
                 If ActionStr(4, j) <> PCAlarmStr(4, j) Then
                     ListBox5.Items.Clear()
                     For i = 1 To AlarmCount(4)

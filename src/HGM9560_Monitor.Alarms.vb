@@ -41,7 +41,7 @@ Partial Public Class HGM9560_Monitor
         Next i
         ' All 544 slots are compared with the last pass. The list is rebuilt only when one of
         ' them differs.
-        For j = 0 To 543          '停机 报警
+        For j = 0 To UBound(ActionStrr, 2)          '停机 报警
             If ActionStr(0, j) <> ActionStrr(0, j) Then
                 ListBox1.Items.Clear()
                 ' When the count is zero the loop adds nothing, so the list stays empty after
@@ -53,7 +53,7 @@ Partial Public Class HGM9560_Monitor
             End If
         Next j
 
-        For j = 0 To 543          '跳闸 停机
+        For j = 0 To UBound(ActionStrr, 2)          '跳闸 停机
             If ActionStr(1, j) <> ActionStrr(1, j) Then
                 ListBox2.Items.Clear()
                 For i = 1 To ActionNum(1)
@@ -63,7 +63,7 @@ Partial Public Class HGM9560_Monitor
             End If
         Next j
 
-        For j = 0 To 543         '分闸 报警
+        For j = 0 To UBound(ActionStrr, 2)         '分闸 报警
             If ActionStr(2, j) <> ActionStrr(2, j) Then
                 ListBox3.Items.Clear()
                 For i = 1 To ActionNum(2)
@@ -74,7 +74,7 @@ Partial Public Class HGM9560_Monitor
         Next j
 
 
-        For j = 0 To 543        '警告
+        For j = 0 To UBound(ActionStrr, 2)        '警告
             If ActionStr(3, j) <> ActionStrr(3, j) Then
                 ListBox4.Items.Clear()
                 For i = 1 To ActionNum(3)
@@ -84,7 +84,7 @@ Partial Public Class HGM9560_Monitor
             End If
         Next j
 
-        For j = 0 To 543           '指示
+        For j = 0 To UBound(ActionStrr, 2)           '指示
             If ActionStr(4, j) <> ActionStrr(4, j) Then
                 ListBox5.Items.Clear()
                 For i = 1 To ActionNum(4)
