@@ -1140,7 +1140,7 @@ Partial Module Initial_Value
             If InitValue(0) = "HGM8110Z" Or InitValue(0) = "HGM8120Z" Then
                 GetActionName(i + 7) = "百葉窗開信號丟失停機"
             Else
-                GetActionName(i + 7) = "保留"
+                GetActionName(i + 7) = "直流過功率報警停機"
             End If
             GetActionName(i + 8) = "可編傳感器程2開路停機"
             GetActionName(i + 9) = "可編程2高停機"
@@ -1496,7 +1496,9 @@ Partial Module Initial_Value
             GetActionName(i + 12) = "可編程傳感器3開路"
             GetActionName(i + 13) = "可編程傳感器3高警告"
             GetActionName(i + 14) = "可編程傳感器3低警告"
-            If InitValue(0) = "HGM8110Z" Or InitValue(0) = "HGM8120Z" Then
+            If InitValue(0) = "HGM8110DC" Or InitValue(0) = "HGM8110DC-1" Or InitValue(0) = "HGM8110ZDC" Then
+                GetActionName(i + 15) = "直流過流警告"
+            ElseIf InitValue(0) = "HGM8110Z" Or InitValue(0) = "HGM8120Z" Then
                 GetActionName(i + 15) = "百葉窗狀態異常"
             Else
                 GetActionName(i + 15) = "輸入模塊2缸溫高"
@@ -2344,10 +2346,12 @@ Partial Module Initial_Value
             GetActionName(i + 12) = "Flexible Sensor 3 Open"
             GetActionName(i + 13) = "Flexible Sensor 3 High"
             GetActionName(i + 14) = "Flexible Sensor 3 Low"
-            If InitValue(0) = "HGM8110Z" Or InitValue(0) = "HGM8120Z" Then
+            If InitValue(0) = "HGM8110DC" Or InitValue(0) = "HGM8110DC-1" Or InitValue(0) = "HGM8110ZDC" Then
+                GetActionName(i + 15) = "DC Over Current"
+            ElseIf InitValue(0) = "HGM8110Z" Or InitValue(0) = "HGM8120Z" Then
                 GetActionName(i + 15) = "Louver Status Abnormal"
             Else
-                GetActionName(i + 15) = "DC Over Current"
+                GetActionName(i + 15) = "EXP 2 Cyl TempHigh"
             End If
             ' This must stay after the preceding If blocks: HGM8110LT and HGM8120LT replace
             ' indices 359, 363 and 367 with mains labels.

@@ -93,8 +93,11 @@ Public Class FormTests
                    Define.IndataConfig(90) = 400
                    Define.IndataConfig(110) = 110
                    Dim gens = DirectCast(Open(main, "发电机电压"), Frm_Gens)
-                   For Each s In {(main.英文EnglishToolStripMenuItem, "Gen Voltage", "Set Value", "Over Voltage Warn"), (main.繁体中文ToolStripMenuItem, "發電機電壓", "閾值", "過壓警告"),
-                                  (main.英文ToolStripMenuItem, "Gen Voltage", "Set Value", "Over Voltage Warn"), (main.简体中文ToolStripMenuItem, "发电机电压", "阈值", "过压警告")}
+                   ' Items 5 and 6 are the alarm names at indices 55 and 367, which the language's list gives this model.
+                   For Each s In {(main.英文EnglishToolStripMenuItem, "Gen Voltage", "Set Value", "Over Voltage Warn", "DC Over Power Shutdown", "EXP 2 Cyl TempHigh"),
+                                  (main.繁体中文ToolStripMenuItem, "發電機電壓", "閾值", "過壓警告", "直流過功率報警停機", "輸入模塊2缸溫高"),
+                                  (main.英文ToolStripMenuItem, "Gen Voltage", "Set Value", "Over Voltage Warn", "DC Over Power Shutdown", "EXP 2 Cyl TempHigh"),
+                                  (main.简体中文ToolStripMenuItem, "发电机电压", "阈值", "过压警告", "直流过功率报警停机", "输入模块2缸温高")}
                        s.Item1.PerformClick()
                        gens = Assert.IsType(Of Frm_Gens)(Define.fr)
                        Assert.True(gens.Visible)
@@ -102,6 +105,7 @@ Public Class FormTests
                        Assert.Equal(s.Item3, gens.Label14.Text)
                        Assert.Equal(s.Item4, gens.CheckBox3.Text)
                        Assert.Equal("110%(440V)", gens.Label33.Text)
+                       Assert.Equal({s.Item5, s.Item6}, {Define.GetActionName(55), Define.GetActionName(367)})
                    Next
                    Open(main, "发电机选项")
                    Assert.Equal(110, CInt(Define.IndataConfig(110)))
@@ -194,6 +198,12 @@ Public Class FormTests
                    Assert.Equal(21, CInt(Define.ComCmd.RemoteControl))
                    Assert.Equal(0, CInt(Define.RemoteContorlFlag))
                    Define.RemoteContorlFlag = 1   ' as step 4 leaves it once it has written
+
+                   ' Bit 351's name is the DC overcurrent warning in each language.
+                   For Each s In {(main.繁体中文ToolStripMenuItem, "直流過流警告"), (main.英文ToolStripMenuItem, "DC Over Current"), (main.简体中文ToolStripMenuItem, "直流过流警告")}
+                       s.Item1.PerformClick()
+                       Assert.Equal(s.Item2, Define.GetActionName(367))
+                   Next
                End Sub)
         Assert.Empty(escaped)
     End Sub
